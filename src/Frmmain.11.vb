@@ -200,9 +200,9 @@ Partial Public Class FrmMain
         If (ComData_Err Or Com_Err) Then
             rwCode = False
             Select Case ReadModulePassword(4)
-                Case ReadPWResult.PWErr
+                Case ReadPWResult.密码错误
 
-                Case ReadPWResult.PWOK
+                Case ReadPWResult.通讯失败
                     ModPassword = CSModPassword
                     OperatorPwd = CSOperator
                     TechnicianPwd = CSTechnician

@@ -1,0 +1,26 @@
+''' <summary>
+''' EVRILINA 自定义协议页（&amp;H109000）：500 个自定义协议字 IndataConfig(4731..5230)，与 Frm_DefXY_9000S 同址。
+''' </summary>
+Public Class Frm_DefXY_9000A
+
+    Private Sub Frm_DefXY_9000A_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        AddConfigGrid(Panel1, 4731, 5230)
+        ReadConfigGrid(Panel1)                                                  '从 IndataConfig 读到画面
+    End Sub
+
+    ''' <summary>
+    ''' ReadWriteFlag 1 = 读，2 = 写，之后清零，以免下次 Enabled 变化重复读写。
+    ''' </summary>
+    Private Sub Frm_DefXY_9000A_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If ReadWriteFlag = 1 Then
+            ReadConfigGrid(Panel1)
+        ElseIf ReadWriteFlag = 2 Then
+            WriteConfigGrid(Panel1)
+        End If
+        ReadWriteFlag = 0
+    End Sub
+
+    Private Sub Frm_DefXY_9000A_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        WriteConfigGrid(Panel1)                                                 '关闭时写回
+    End Sub
+End Class
