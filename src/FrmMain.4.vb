@@ -4,6 +4,16 @@ Imports System.IO.Ports
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Also runs when code sets SelectedNode. The open page is closed first, so it stores its
+    ''' values (FormClosed → WriteValue) before the next page reads them.
+    ''' </summary>
+    Private Sub TreeView1_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
+        fr.Close()
+        Tag_treeview = e.Node.Tag
+        TreeViewEvents(e.Node.Text)
+    End Sub
+
     Public Sub TreeViewEvents(ByVal TextStr As String)
         ' Tags from &H110000 upward are the data and calibration pages, so the title comes from
         ' the model the controller reports in RealTimeData. Lower tags use the configured model
@@ -436,7 +446,7 @@ Partial Public Class FrmMain
         Me.Text = Me.Text & "  " & "V" & SoftwareNumber
         fr.Text = TextStr
         fr.AutoScroll = True
-        fr.AutoSize = True
+        ' No AutoSize: it would shrink the maximized page to its content (Mono).
         fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         ' MdiParent must be set before Show so the page opens inside this window. ControlBox off
         ' together with Maximized makes it fill the client area.

@@ -27,6 +27,10 @@ Partial Public Class FrmMain
         End If
     End Sub
 
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Close()
+    End Sub
+
     ''' <summary>
     ''' Ctrl+J arrives as Chr(10) and Ctrl+Z as Chr(26). Only the pair typed in that order reaches
     ''' "JZ", and any other key clears the partial sequence.

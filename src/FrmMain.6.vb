@@ -60,7 +60,6 @@ Partial Public Class FrmMain
                     Me.Label1.Text = "数据校准"
                     Me.Text = InitValue(0)
                     fr.AutoScroll = True
-                    fr.AutoSize = True
                     fr.AutoSizeMode = Windows.Forms.AutoSizeMode.GrowAndShrink
                     ' The parent is set before Show so the page opens as a maximized child of this
                     ' window.
@@ -153,7 +152,6 @@ Partial Public Class FrmMain
                     Me.Label1.Text = "Data Adjust"
                     Me.Text = InitValue(0)
                     fr.AutoScroll = True
-                    fr.AutoSize = True
                     fr.AutoSizeMode = Windows.Forms.AutoSizeMode.GrowAndShrink
                     fr.MdiParent = Me
                     fr.ControlBox = False

@@ -9,7 +9,124 @@ Partial Public Class Frm_AIN8_2
     Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
     Friend WithEvents Panel11 As System.Windows.Forms.Panel
 
-    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ''' <summary>
+    ''' AIN8-2 channel Sensor_AIN8_2_Num (0-7) owns the 35-word record at 11017 + 35 * channel,
+    ''' laid out like a sensor record of Frm_Sensor1 (offsets 19-34 hold the curve that
+    ''' Frm_curveAIN82 edits), and the names Config_string_defineAIN82_CN/US(channel).
+    ''' </summary>
+    Private Config_Addr As Integer
+
+    Private Sub Frm_AIN8_2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Config_Addr = 11017 + Sensor_AIN8_2_Num * 35
+        If InitValue(1) = 0 Then
+            ComboBox1.Items.AddRange(AIN8SensorType_C)
+            ComboBox3.Items.AddRange({"无动作", Action_C(0)})
+        Else
+            ComboBox1.Items.AddRange(AIN8SensorType_E)
+            ComboBox3.Items.AddRange({"None", Action_E(0)})
+        End If
+        ReadValue()
+    End Sub
+
+    Private Sub Frm_AIN8_2_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If ReadWriteFlag = 1 Then
+            ReadValue()
+        ElseIf ReadWriteFlag = 2 Then
+            WriteValue()
+        End If
+        ReadWriteFlag = 0
+    End Sub
+
+    Private Sub Frm_AIN8_2_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        WriteValue()
+    End Sub
+
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        Sensor_select()
+    End Sub
+
+    Private Sub ReadValue()
+        Try
+            ComboBox1.SelectedIndex = IndataConfig(Config_Addr + 0)
+            TrackBar9.Value = IndataConfig(Config_Addr + 3)
+            Sensor_select()
+            ComboBox2.SelectedIndex = IndataConfig(Config_Addr + 1)
+            ComboBox3.SelectedIndex = 1
+            TrackBar8.Value = IndataConfig(Config_Addr + 2)
+            CheckBox4.Checked = IndataConfig(Config_Addr + 5)
+            TrackBar7.Value = IndataConfig(Config_Addr + 6)
+            TrackBar6.Value = IndataConfig(Config_Addr + 7)
+            CheckBox2.Checked = IndataConfig(Config_Addr + 8)
+            TrackBar5.Value = IndataConfig(Config_Addr + 9)
+            TrackBar4.Value = IndataConfig(Config_Addr + 10)
+            CheckBox3.Checked = IndataConfig(Config_Addr + 11)
+            TrackBar16.Value = IndataConfig(Config_Addr + 12)
+            TrackBar15.Value = IndataConfig(Config_Addr + 13)
+            TrackBar14.Value = IndataConfig(Config_Addr + 14)
+            CheckBox1.Checked = IndataConfig(Config_Addr + 15)
+            TrackBar3.Value = IndataConfig(Config_Addr + 16)
+            TrackBar2.Value = IndataConfig(Config_Addr + 17)
+            TrackBar1.Value = IndataConfig(Config_Addr + 18)
+            TextBox1.Text = Replace(Config_string_defineAIN82_CN(Sensor_AIN8_2_Num), " ", "")
+            TextBox2.Text = Trim(Config_string_defineAIN82_US(Sensor_AIN8_2_Num))
+            If Len(Trim(TextBox1.Text)) = 0 Then
+                TextBox1.Text = info_Text_C(50)
+                TextBox1.ForeColor = Color.FromArgb(124, 124, 124)
+            End If
+            If Len(Trim(TextBox2.Text)) = 0 Then
+                TextBox2.Text = info_Text_E(50)
+                TextBox2.ForeColor = Color.FromArgb(124, 124, 124)
+            End If
+        Catch ex As Exception
+            MsgBox(Text & "   " & Info(info_Text.读取配置数据错误))
+            Exit Sub
+        End Try
+        Panel5.Enabled = CheckBox4.Checked
+        Panel2.Enabled = CheckBox2.Checked
+        Panel3.Enabled = CheckBox3.Checked
+        Panel4.Enabled = CheckBox1.Checked
+    End Sub
+
+    Public Sub WriteValue()
+        Try
+            IndataConfig(Config_Addr + 0) = ComboBox1.SelectedIndex
+            IndataConfig(Config_Addr + 1) = ComboBox2.SelectedIndex
+            IndataConfig(Config_Addr + 2) = TrackBar8.Value
+            IndataConfig(Config_Addr + 3) = TrackBar9.Value
+            IndataConfig(Config_Addr + 4) = ComboBox3.SelectedIndex
+            IndataConfig(Config_Addr + 5) = IIf(CheckBox4.Checked, 1, 0)
+            IndataConfig(Config_Addr + 6) = TrackBar7.Value
+            IndataConfig(Config_Addr + 7) = TrackBar6.Value
+            IndataConfig(Config_Addr + 8) = IIf(CheckBox2.Checked, 1, 0)
+            IndataConfig(Config_Addr + 9) = TrackBar5.Value
+            IndataConfig(Config_Addr + 10) = TrackBar4.Value
+            IndataConfig(Config_Addr + 11) = IIf(CheckBox3.Checked, 1, 0)
+            IndataConfig(Config_Addr + 12) = TrackBar16.Value
+            IndataConfig(Config_Addr + 13) = TrackBar15.Value
+            IndataConfig(Config_Addr + 14) = TrackBar14.Value
+            IndataConfig(Config_Addr + 15) = IIf(CheckBox1.Checked, 1, 0)
+            IndataConfig(Config_Addr + 16) = TrackBar3.Value
+            IndataConfig(Config_Addr + 17) = TrackBar2.Value
+            IndataConfig(Config_Addr + 18) = TrackBar1.Value
+            ' A placeholder in either language counts as no name, as in Frm_Sensor1.
+            If TextBox1.Text <> info_Text_C(50) And TextBox1.Text <> info_Text_E(50) Then
+                TextBox1.Text = TextBox1.Text.Replace(" ", "")
+                Config_string_defineAIN82_CN(Sensor_AIN8_2_Num) = TextBox1.Text
+            Else
+                Config_string_defineAIN82_CN(Sensor_AIN8_2_Num) = ""
+            End If
+            If TextBox2.Text <> info_Text_C(50) And TextBox2.Text <> info_Text_E(50) Then
+                TextBox2.Text = Trim(TextBox2.Text)
+                Config_string_defineAIN82_US(Sensor_AIN8_2_Num) = TextBox2.Text
+            Else
+                Config_string_defineAIN82_US(Sensor_AIN8_2_Num) = ""
+            End If
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
         ' This first rule decides Button1 only for sensor numbers up to 4. For higher numbers it
         ' is overridden just below.
         If (ComboBox2.SelectedIndex = 0) Or (ComboBox1.SelectedIndex = 3 And (Sensor_Frm_Num = 30 Or Sensor_Frm_Num = 31 Or Sensor_Frm_Num = 50 Or Sensor_Frm_Num = 51 Or Sensor_Frm_Num > 140)) Then
@@ -172,15 +289,15 @@ Partial Public Class Frm_AIN8_2
         End Select
     End Sub
 
-    Private Sub TextBox1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBox1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyUp
         ' The text is passed through Str_sd after every key release.
         TextBox1.Text = Str_sd(TextBox1.Text, True)
 
     End Sub
-    Private Sub TextBox2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBox2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox2.KeyUp
         TextBox2.Text = Str_sd(TextBox2.Text, True)
     End Sub
-    Private Sub TextBox1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.LostFocus
 
         ' A blank or whitespace-only name is replaced by the placeholder in grey, so the field is
         ' never left empty after focus moves away.
@@ -191,7 +308,7 @@ Partial Public Class Frm_AIN8_2
 
 
     End Sub
-    Private Sub TextBox2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox2.LostFocus
 
         If Len(Trim(TextBox2.Text)) = 0 Then
             TextBox2.Text = info_Text_E(50)
@@ -201,7 +318,7 @@ Partial Public Class Frm_AIN8_2
     End Sub
 
 
-    Private Sub TextBox1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TextBox1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TextBox1.MouseClick
         ' Both language variants of the placeholder are cleared. The text may have been set in
         ' either language.
         If TextBox1.Text = info_Text_C(50) Or TextBox1.Text = info_Text_E(50) Then
@@ -210,17 +327,17 @@ Partial Public Class Frm_AIN8_2
         End If
 
     End Sub
-    Private Sub TextBox2_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TextBox2_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TextBox2.MouseClick
         If TextBox2.Text = info_Text_C(50) Or TextBox2.Text = info_Text_E(50) Then
             TextBox2.Text = ""
             TextBox2.ForeColor = System.Drawing.Color.Black
         End If
     End Sub
 
-    Private Sub TextBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TextBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TextBox1.MouseUp
         TextBox1.Text = Str_sd(TextBox1.Text, True)
     End Sub
-    Private Sub TextBox2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TextBox2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TextBox2.MouseUp
         TextBox2.Text = Str_sd(TextBox2.Text, True)
     End Sub
 
@@ -290,13 +407,13 @@ Partial Public Class Frm_AIN8_2
         NumericUpDown12.Value = TrackBar9.Value * 0.1
 
     End Sub
-    Private Sub TextBox1_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub TextBox1_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox1.TextChanged
         ' The placeholder text is skipped so that only typed text is checked against the 20 limit.
         If Me.TextBox1.Text <> info_Text_C(50) And Me.TextBox1.Text <> info_Text_E(50) Then
             ChkTxtMaxByte(TextBox1, 20)
         End If
     End Sub
-    Private Sub TextBox2_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub TextBox2_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox2.TextChanged
         If Me.TextBox2.Text <> info_Text_C(50) And Me.TextBox2.Text <> info_Text_E(50) Then
             ChkTxtMaxByte(TextBox2, 20)
         End If

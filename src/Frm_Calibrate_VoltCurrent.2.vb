@@ -19,7 +19,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         Dim Sensor_exp() As UShort
     End Structure
   
-    Private Sub AButton100_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AButton100_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AButton100.CheckedChanged, AButton300.CheckedChanged, AButton800.CheckedChanged
         ' Only the first checked button's case runs; if none is checked, both values stay as they
         ' were.
         Select Case True
@@ -35,7 +35,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         End Select
     End Sub
 
-    Private Sub Button42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 
+    Private Sub Button42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button42.Click
         ' A nonzero WriteJZData means an earlier calibration write is still pending, so this click
         ' queues nothing.
         If ComCmd.WriteJZData <> 0 Then Exit Sub

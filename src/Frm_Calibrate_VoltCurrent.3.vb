@@ -4,6 +4,34 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     Private RValue As ReadValue = New ReadValue With {.Sensor = New UShort(20) {}}
     Private RXishu As ReadXishu = New ReadXishu With {.Sensor = New UShort(20) {}}
 
+    Private Sub Frm_Calibrate_VoltCurrent_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        TmrDisplay.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Slot k goes with calibration register 6400 + k, polled into JZSJData(k) (&amp;H121000). Its
+    ''' live reading is RealTimeData(k + 2): sensors 1-8 (6..13) for Buttons 1-8 and the three
+    ''' voltages (14..16, x0.1 V) for Buttons 9-11. Slots 15-20 are the high-voltage bands
+    ''' 6427-6432 (JZSJData 27..32). RPU560A uses its two voltages and 12334/12335 for slots 12/13,
+    ''' as Frm_Calibrate_560B does. The readings for slots 15/16 are not known, so they stay 0.
+    ''' </summary>
+    Private Sub TmrDisplay_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmrDisplay.Tick
+        Dim k As Integer
+        For k = 4 To 14
+            RValue.Sensor(k) = Define.RealTimeData(k + 2)
+            RXishu.Sensor(k) = Define.JZSJData(k)
+        Next
+        For k = 15 To 20
+            RXishu.Sensor(k) = Define.JZSJData(k + 12)
+        Next
+        If Define.ControlType = 560 Then
+            RValue.Sensor(12) = Define.RealTimeData(176)
+            RValue.Sensor(13) = Define.RealTimeData(177)
+            RXishu.Sensor(12) = Define.JZSJData(97)
+            RXishu.Sensor(13) = Define.JZSJData(98)
+        End If
+    End Sub
+
     ''' <summary>
     ''' Queues one point for channel 0..15 of the module picked by RadioButton1..6 (Buttons 16..31).
     ''' </summary>

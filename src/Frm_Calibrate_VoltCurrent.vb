@@ -4,7 +4,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
 
 #Region "校准"
 
-    Private Sub ButtonNum_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ButtonNum_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click, Button2.Click, Button3.Click, Button4.Click, Button5.Click, Button6.Click, Button7.Click, Button8.Click, Button9.Click, Button10.Click, Button11.Click, Button12.Click, Button13.Click, Button14.Click, Button15.Click, Button16.Click, Button17.Click, Button18.Click, Button19.Click, Button20.Click, Button21.Click, Button22.Click, Button23.Click, Button24.Click, Button25.Click, Button26.Click, Button27.Click, Button28.Click, Button29.Click, Button30.Click, Button31.Click, Button40.Click, Button41.Click, Button46.Click
 
         ' A nonzero WriteJZData means a calibration write is still queued, so clicks are ignored
         ' until it returns to 0. Every rejection below resets it to 0 so the screen does not stay
@@ -196,7 +196,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     ''' Queues all calibration points at once. Models 9030/9060 get 14 points (8 standard plus 3
     ''' positive and 3 negative high-voltage bands), and others get the 8 standard points.
     ''' </summary>
-    Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button32.Click
         Dim i As Byte
         Dim j As Byte
         Dim k As Byte

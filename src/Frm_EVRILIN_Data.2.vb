@@ -6,7 +6,7 @@ Partial Public Class Frm_EVRILIN_Data
     ''' Runs on every timer tick. Control visibility is recomputed from ControlType each time, so
     ''' any change made elsewhere is overwritten on the next tick.
     ''' </summary>
-    Private Sub TmrDisplay_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TmrDisplay_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmrDisplay.Tick
         AlarmsDisplay()
         Dim i As Byte = 0
         ' 9030 and 9060 show the extended panels and hide the start and stop buttons (Button18,
@@ -682,7 +682,7 @@ Partial Public Class Frm_EVRILIN_Data
     ''' Commands are chosen by the sender's Name, so renaming a designer button silently stops its
     ''' command. CType throws InvalidCastException if the sender is not a Button.
     ''' </summary>
-    Private Sub ButtonNum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonNum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click, Button18.Click, Button19.Click, Button20.Click, Button21.Click, Button22.Click, Button23.Click, Button2.Click, Button1.Click
 
         Dim Bu As Button = CType(sender, Button)
         Select Case Bu.Name

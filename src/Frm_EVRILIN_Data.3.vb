@@ -53,7 +53,7 @@ Partial Public Class Frm_EVRILIN_Data
     Friend WithEvents Label103 As System.Windows.Forms.Label
     Friend WithEvents Label104 As System.Windows.Forms.Label
 
-    Private Sub ButtonNum_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonNum_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.MouseEnter, Button18.MouseEnter, Button19.MouseEnter, Button20.MouseEnter, Button21.MouseEnter, Button22.MouseEnter, Button23.MouseEnter
         Dim btn As Button = sender
         Dim btnText As String = ""
         btn.Cursor = Cursors.Hand
@@ -99,7 +99,7 @@ Partial Public Class Frm_EVRILIN_Data
         ToolTip1.SetToolTip(btn, btnText)
     End Sub
 
-    Private Sub Button17_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button17_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.MouseLeave, Button18.MouseLeave, Button19.MouseLeave, Button20.MouseLeave, Button21.MouseLeave, Button22.MouseLeave, Button23.MouseLeave
         Dim btn As Button = sender
         btn.Cursor = Cursors.Hand
         ' The tooltip is hidden on leave so it does not stay up after the pointer moves to another
@@ -108,7 +108,7 @@ Partial Public Class Frm_EVRILIN_Data
     End Sub
 
 
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RadioButton1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles RadioButton1.CheckedChanged
         ' Values and captions are refreshed only while checked. Unchecking leaves the last text in
         ' place. Captions are rewritten each time, so a language change shows up on the next
         ' check.
@@ -157,7 +157,7 @@ Partial Public Class Frm_EVRILIN_Data
         End If
     End Sub
 
-    Private Sub RadioButton1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RadioButton1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles RadioButton1.Click
         ' Clicking a checked button unchecks it, so this radio button acts as a toggle. While it
         ' is hidden, a click always leaves it unchecked.
         If RadioButton1.Checked Or Not RadioButton1.Visible Then RadioButton1.Checked = False Else RadioButton1.Checked = True

@@ -18,7 +18,12 @@ Partial Public Class Frm_EVRILIN_Data
     Friend WithEvents Label43 As System.Windows.Forms.Label
     Friend WithEvents Label44 As System.Windows.Forms.Label
 
-    Public ActionStr(,) As String
+    Public ActionStr(5, 50) As String
+
+    Private Sub Frm_EVRILIN_Data_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        TmrDisplay.Enabled = True
+    End Sub
+
     Sub AlarmsDisplay()
         Dim ActionStr22(5, 50) As String
         Dim ActionNum(5) As Byte

@@ -17,11 +17,11 @@ Partial Public Class Frm_Engine
 
 #Region "滑动条和数值条事件"
     ''' <summary>
-    ''' Shared Scroll handler for every slider on this screen. It picks the slider by its Name
+    ''' Shared value-change handler for every slider on this screen. It picks the slider by its Name
     ''' string, so renaming a TrackBar in the designer silently stops its field and label from
     ''' updating.
     ''' </summary>
-    Private Sub TrackBarObj_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TrackBarObj_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar1.ValueChanged, TrackBar2.ValueChanged, TrackBar3.ValueChanged, TrackBar4.ValueChanged, TrackBar5.ValueChanged, TrackBar6.ValueChanged, TrackBar7.ValueChanged, TrackBar8.ValueChanged, TrackBar9.ValueChanged, TrackBar10.ValueChanged, TrackBar11.ValueChanged, TrackBar25.ValueChanged, TrackBar26.ValueChanged
         Dim NewTrackBar As System.Windows.Forms.TrackBar
         ' The sender is assigned straight to a TrackBar, so this handler only accepts TrackBar
         ' senders; any other sender type fails the conversion.

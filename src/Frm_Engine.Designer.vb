@@ -53,25 +53,40 @@ Partial Class Frm_Engine
         Me.CheckBox21 = New System.Windows.Forms.CheckBox
         Me.CheckBox20 = New System.Windows.Forms.CheckBox
         Me.GroupBox4 = New System.Windows.Forms.GroupBox
+        Me.Label24 = New System.Windows.Forms.Label
+        Me.Label11 = New System.Windows.Forms.Label
         Me.NumericUpDown2 = New System.Windows.Forms.NumericUpDown
         Me.GroupBox11 = New System.Windows.Forms.GroupBox
+        Me.Label16 = New System.Windows.Forms.Label
         Me.ComboBox3 = New System.Windows.Forms.ComboBox
         Me.CheckBox10 = New System.Windows.Forms.CheckBox
         Me.CheckBox9 = New System.Windows.Forms.CheckBox
         Me.Panel3 = New System.Windows.Forms.Panel
+        Me.Label75 = New System.Windows.Forms.Label
+        Me.Label8 = New System.Windows.Forms.Label
         Me.NumericUpDown6 = New System.Windows.Forms.NumericUpDown
         Me.Label10 = New System.Windows.Forms.Label
         Me.TrackBar25 = New System.Windows.Forms.TrackBar
         Me.Panel4 = New System.Windows.Forms.Panel
+        Me.Label13 = New System.Windows.Forms.Label
+        Me.Label76 = New System.Windows.Forms.Label
         Me.NumericUpDown7 = New System.Windows.Forms.NumericUpDown
         Me.TrackBar26 = New System.Windows.Forms.TrackBar
         Me.Label12 = New System.Windows.Forms.Label
         Me.GroupBox5 = New System.Windows.Forms.GroupBox
+        Me.Label53 = New System.Windows.Forms.Label
+        Me.Label49 = New System.Windows.Forms.Label
         Me.Panel16 = New System.Windows.Forms.Panel
+        Me.Label60 = New System.Windows.Forms.Label
+        Me.Label57 = New System.Windows.Forms.Label
+        Me.Label54 = New System.Windows.Forms.Label
         Me.NumericUpDown15 = New System.Windows.Forms.NumericUpDown
         Me.TrackBar10 = New System.Windows.Forms.TrackBar
         Me.Label56 = New System.Windows.Forms.Label
         Me.Panel15 = New System.Windows.Forms.Panel
+        Me.Label46 = New System.Windows.Forms.Label
+        Me.Label47 = New System.Windows.Forms.Label
+        Me.Label43 = New System.Windows.Forms.Label
         Me.TrackBar9 = New System.Windows.Forms.TrackBar
         Me.NumericUpDown14 = New System.Windows.Forms.NumericUpDown
         Me.Label45 = New System.Windows.Forms.Label
@@ -79,16 +94,29 @@ Partial Class Frm_Engine
         Me.ComboBox10 = New System.Windows.Forms.ComboBox
         Me.CheckBox5 = New System.Windows.Forms.CheckBox
         Me.Panel14 = New System.Windows.Forms.Panel
+        Me.Label48 = New System.Windows.Forms.Label
+        Me.Label50 = New System.Windows.Forms.Label
+        Me.Label52 = New System.Windows.Forms.Label
+        Me.Label55 = New System.Windows.Forms.Label
         Me.ComboBox4 = New System.Windows.Forms.ComboBox
         Me.NumericUpDown16 = New System.Windows.Forms.NumericUpDown
         Me.Label51 = New System.Windows.Forms.Label
         Me.TrackBar11 = New System.Windows.Forms.TrackBar
         Me.Panel13 = New System.Windows.Forms.Panel
+        Me.Label33 = New System.Windows.Forms.Label
+        Me.Label32 = New System.Windows.Forms.Label
+        Me.Label30 = New System.Windows.Forms.Label
         Me.TrackBar6 = New System.Windows.Forms.TrackBar
         Me.Label31 = New System.Windows.Forms.Label
         Me.NumericUpDown11 = New System.Windows.Forms.NumericUpDown
         Me.CheckBox4 = New System.Windows.Forms.CheckBox
         Me.Panel12 = New System.Windows.Forms.Panel
+        Me.Label34 = New System.Windows.Forms.Label
+        Me.Label36 = New System.Windows.Forms.Label
+        Me.Label38 = New System.Windows.Forms.Label
+        Me.Label39 = New System.Windows.Forms.Label
+        Me.Label40 = New System.Windows.Forms.Label
+        Me.Label41 = New System.Windows.Forms.Label
         Me.NumericUpDown12 = New System.Windows.Forms.NumericUpDown
         Me.NumericUpDown13 = New System.Windows.Forms.NumericUpDown
         Me.Label35 = New System.Windows.Forms.Label
@@ -96,27 +124,47 @@ Partial Class Frm_Engine
         Me.TrackBar7 = New System.Windows.Forms.TrackBar
         Me.TrackBar8 = New System.Windows.Forms.TrackBar
         Me.Panel5 = New System.Windows.Forms.Panel
+        Me.Label23 = New System.Windows.Forms.Label
         Me.CheckBox1 = New System.Windows.Forms.CheckBox
         Me.NumericUpDown1 = New System.Windows.Forms.NumericUpDown
         Me.GroupBox2 = New System.Windows.Forms.GroupBox
         Me.Panel11 = New System.Windows.Forms.Panel
+        Me.Label26 = New System.Windows.Forms.Label
+        Me.Label28 = New System.Windows.Forms.Label
+        Me.Label29 = New System.Windows.Forms.Label
         Me.NumericUpDown10 = New System.Windows.Forms.NumericUpDown
         Me.TrackBar5 = New System.Windows.Forms.TrackBar
         Me.Label27 = New System.Windows.Forms.Label
         Me.Panel10 = New System.Windows.Forms.Panel
+        Me.Label20 = New System.Windows.Forms.Label
+        Me.Label22 = New System.Windows.Forms.Label
+        Me.Label25 = New System.Windows.Forms.Label
         Me.NumericUpDown9 = New System.Windows.Forms.NumericUpDown
         Me.TrackBar4 = New System.Windows.Forms.TrackBar
         Me.Label21 = New System.Windows.Forms.Label
         Me.Panel9 = New System.Windows.Forms.Panel
+        Me.Label19 = New System.Windows.Forms.Label
+        Me.Label18 = New System.Windows.Forms.Label
         Me.NumericUpDown8 = New System.Windows.Forms.NumericUpDown
         Me.Panel8 = New System.Windows.Forms.Panel
         Me.CheckBox2 = New System.Windows.Forms.CheckBox
         Me.Panel6 = New System.Windows.Forms.Panel
+        Me.Label15 = New System.Windows.Forms.Label
+        Me.Label1 = New System.Windows.Forms.Label
         Me.ComboBox2 = New System.Windows.Forms.ComboBox
         Me.ComboBox1 = New System.Windows.Forms.ComboBox
         Me.CheckBox3 = New System.Windows.Forms.CheckBox
         Me.Panel1 = New System.Windows.Forms.Panel
+        Me.Label59 = New System.Windows.Forms.Label
+        Me.Label58 = New System.Windows.Forms.Label
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.Label6 = New System.Windows.Forms.Label
+        Me.Label2 = New System.Windows.Forms.Label
         Me.Panel7 = New System.Windows.Forms.Panel
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.Label14 = New System.Windows.Forms.Label
+        Me.Label9 = New System.Windows.Forms.Label
         Me.NumericUpDown5 = New System.Windows.Forms.NumericUpDown
         Me.TrackBar3 = New System.Windows.Forms.TrackBar
         Me.Label7 = New System.Windows.Forms.Label
@@ -381,10 +429,23 @@ Partial Class Frm_Engine
         '
         Me.GroupBox4.Controls.Add(Me.NumericUpDown2)
         Me.GroupBox4.Controls.Add(Me.GroupBox11)
+        Me.GroupBox4.Controls.Add(Me.Label24)
+        Me.GroupBox4.Controls.Add(Me.Label11)
         resources.ApplyResources(Me.GroupBox4, "GroupBox4")
         Me.GroupBox4.ForeColor = System.Drawing.Color.Blue
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.TabStop = False
+        '
+        'Label24
+        '
+        resources.ApplyResources(Me.Label24, "Label24")
+        Me.Label24.Name = "Label24"
+        '
+        'Label11
+        '
+        resources.ApplyResources(Me.Label11, "Label11")
+        Me.Label11.ForeColor = System.Drawing.Color.Black
+        Me.Label11.Name = "Label11"
         '
         'NumericUpDown2
         '
@@ -401,10 +462,17 @@ Partial Class Frm_Engine
         Me.GroupBox11.Controls.Add(Me.CheckBox9)
         Me.GroupBox11.Controls.Add(Me.Panel3)
         Me.GroupBox11.Controls.Add(Me.Panel4)
+        Me.GroupBox11.Controls.Add(Me.Label16)
         resources.ApplyResources(Me.GroupBox11, "GroupBox11")
         Me.GroupBox11.ForeColor = System.Drawing.Color.Blue
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.TabStop = False
+        '
+        'Label16
+        '
+        resources.ApplyResources(Me.Label16, "Label16")
+        Me.Label16.ForeColor = System.Drawing.Color.Black
+        Me.Label16.Name = "Label16"
         '
         'ComboBox3
         '
@@ -432,8 +500,21 @@ Partial Class Frm_Engine
         Me.Panel3.Controls.Add(Me.NumericUpDown6)
         Me.Panel3.Controls.Add(Me.Label10)
         Me.Panel3.Controls.Add(Me.TrackBar25)
+        Me.Panel3.Controls.Add(Me.Label75)
+        Me.Panel3.Controls.Add(Me.Label8)
         resources.ApplyResources(Me.Panel3, "Panel3")
         Me.Panel3.Name = "Panel3"
+        '
+        'Label75
+        '
+        resources.ApplyResources(Me.Label75, "Label75")
+        Me.Label75.Name = "Label75"
+        '
+        'Label8
+        '
+        resources.ApplyResources(Me.Label8, "Label8")
+        Me.Label8.ForeColor = System.Drawing.Color.Black
+        Me.Label8.Name = "Label8"
         '
         'NumericUpDown6
         '
@@ -460,8 +541,21 @@ Partial Class Frm_Engine
         Me.Panel4.Controls.Add(Me.NumericUpDown7)
         Me.Panel4.Controls.Add(Me.TrackBar26)
         Me.Panel4.Controls.Add(Me.Label12)
+        Me.Panel4.Controls.Add(Me.Label13)
+        Me.Panel4.Controls.Add(Me.Label76)
         resources.ApplyResources(Me.Panel4, "Panel4")
         Me.Panel4.Name = "Panel4"
+        '
+        'Label13
+        '
+        resources.ApplyResources(Me.Label13, "Label13")
+        Me.Label13.ForeColor = System.Drawing.Color.Black
+        Me.Label13.Name = "Label13"
+        '
+        'Label76
+        '
+        resources.ApplyResources(Me.Label76, "Label76")
+        Me.Label76.Name = "Label76"
         '
         'NumericUpDown7
         '
@@ -501,18 +595,53 @@ Partial Class Frm_Engine
         Me.GroupBox5.Controls.Add(Me.Panel5)
         Me.GroupBox5.Controls.Add(Me.GroupBox2)
         Me.GroupBox5.Controls.Add(Me.Panel1)
+        Me.GroupBox5.Controls.Add(Me.Label53)
+        Me.GroupBox5.Controls.Add(Me.Label49)
         resources.ApplyResources(Me.GroupBox5, "GroupBox5")
         Me.GroupBox5.ForeColor = System.Drawing.Color.Blue
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.TabStop = False
+        '
+        'Label53
+        '
+        resources.ApplyResources(Me.Label53, "Label53")
+        Me.Label53.ForeColor = System.Drawing.Color.Black
+        Me.Label53.Name = "Label53"
+        '
+        'Label49
+        '
+        resources.ApplyResources(Me.Label49, "Label49")
+        Me.Label49.ForeColor = System.Drawing.Color.Black
+        Me.Label49.Name = "Label49"
         '
         'Panel16
         '
         Me.Panel16.Controls.Add(Me.NumericUpDown15)
         Me.Panel16.Controls.Add(Me.TrackBar10)
         Me.Panel16.Controls.Add(Me.Label56)
+        Me.Panel16.Controls.Add(Me.Label60)
+        Me.Panel16.Controls.Add(Me.Label57)
+        Me.Panel16.Controls.Add(Me.Label54)
         resources.ApplyResources(Me.Panel16, "Panel16")
         Me.Panel16.Name = "Panel16"
+        '
+        'Label60
+        '
+        resources.ApplyResources(Me.Label60, "Label60")
+        Me.Label60.ForeColor = System.Drawing.Color.Black
+        Me.Label60.Name = "Label60"
+        '
+        'Label57
+        '
+        resources.ApplyResources(Me.Label57, "Label57")
+        Me.Label57.ForeColor = System.Drawing.Color.Black
+        Me.Label57.Name = "Label57"
+        '
+        'Label54
+        '
+        resources.ApplyResources(Me.Label54, "Label54")
+        Me.Label54.ForeColor = System.Drawing.Color.Blue
+        Me.Label54.Name = "Label54"
         '
         'NumericUpDown15
         '
@@ -541,8 +670,29 @@ Partial Class Frm_Engine
         Me.Panel15.Controls.Add(Me.TrackBar9)
         Me.Panel15.Controls.Add(Me.NumericUpDown14)
         Me.Panel15.Controls.Add(Me.Label45)
+        Me.Panel15.Controls.Add(Me.Label46)
+        Me.Panel15.Controls.Add(Me.Label47)
+        Me.Panel15.Controls.Add(Me.Label43)
         resources.ApplyResources(Me.Panel15, "Panel15")
         Me.Panel15.Name = "Panel15"
+        '
+        'Label46
+        '
+        resources.ApplyResources(Me.Label46, "Label46")
+        Me.Label46.ForeColor = System.Drawing.Color.Black
+        Me.Label46.Name = "Label46"
+        '
+        'Label47
+        '
+        resources.ApplyResources(Me.Label47, "Label47")
+        Me.Label47.ForeColor = System.Drawing.Color.Black
+        Me.Label47.Name = "Label47"
+        '
+        'Label43
+        '
+        resources.ApplyResources(Me.Label43, "Label43")
+        Me.Label43.ForeColor = System.Drawing.Color.Blue
+        Me.Label43.Name = "Label43"
         '
         'TrackBar9
         '
@@ -596,8 +746,36 @@ Partial Class Frm_Engine
         Me.Panel14.Controls.Add(Me.NumericUpDown16)
         Me.Panel14.Controls.Add(Me.Label51)
         Me.Panel14.Controls.Add(Me.TrackBar11)
+        Me.Panel14.Controls.Add(Me.Label48)
+        Me.Panel14.Controls.Add(Me.Label50)
+        Me.Panel14.Controls.Add(Me.Label52)
+        Me.Panel14.Controls.Add(Me.Label55)
         resources.ApplyResources(Me.Panel14, "Panel14")
         Me.Panel14.Name = "Panel14"
+        '
+        'Label48
+        '
+        resources.ApplyResources(Me.Label48, "Label48")
+        Me.Label48.ForeColor = System.Drawing.Color.Black
+        Me.Label48.Name = "Label48"
+        '
+        'Label50
+        '
+        resources.ApplyResources(Me.Label50, "Label50")
+        Me.Label50.ForeColor = System.Drawing.Color.Blue
+        Me.Label50.Name = "Label50"
+        '
+        'Label52
+        '
+        resources.ApplyResources(Me.Label52, "Label52")
+        Me.Label52.ForeColor = System.Drawing.Color.Black
+        Me.Label52.Name = "Label52"
+        '
+        'Label55
+        '
+        resources.ApplyResources(Me.Label55, "Label55")
+        Me.Label55.ForeColor = System.Drawing.Color.Black
+        Me.Label55.Name = "Label55"
         '
         'ComboBox4
         '
@@ -633,8 +811,29 @@ Partial Class Frm_Engine
         Me.Panel13.Controls.Add(Me.TrackBar6)
         Me.Panel13.Controls.Add(Me.Label31)
         Me.Panel13.Controls.Add(Me.NumericUpDown11)
+        Me.Panel13.Controls.Add(Me.Label33)
+        Me.Panel13.Controls.Add(Me.Label32)
+        Me.Panel13.Controls.Add(Me.Label30)
         resources.ApplyResources(Me.Panel13, "Panel13")
         Me.Panel13.Name = "Panel13"
+        '
+        'Label33
+        '
+        resources.ApplyResources(Me.Label33, "Label33")
+        Me.Label33.ForeColor = System.Drawing.Color.Black
+        Me.Label33.Name = "Label33"
+        '
+        'Label32
+        '
+        resources.ApplyResources(Me.Label32, "Label32")
+        Me.Label32.ForeColor = System.Drawing.Color.Black
+        Me.Label32.Name = "Label32"
+        '
+        'Label30
+        '
+        resources.ApplyResources(Me.Label30, "Label30")
+        Me.Label30.ForeColor = System.Drawing.Color.Blue
+        Me.Label30.Name = "Label30"
         '
         'TrackBar6
         '
@@ -673,8 +872,50 @@ Partial Class Frm_Engine
         Me.Panel12.Controls.Add(Me.Label37)
         Me.Panel12.Controls.Add(Me.TrackBar7)
         Me.Panel12.Controls.Add(Me.TrackBar8)
+        Me.Panel12.Controls.Add(Me.Label34)
+        Me.Panel12.Controls.Add(Me.Label36)
+        Me.Panel12.Controls.Add(Me.Label38)
+        Me.Panel12.Controls.Add(Me.Label39)
+        Me.Panel12.Controls.Add(Me.Label40)
+        Me.Panel12.Controls.Add(Me.Label41)
         resources.ApplyResources(Me.Panel12, "Panel12")
         Me.Panel12.Name = "Panel12"
+        '
+        'Label34
+        '
+        resources.ApplyResources(Me.Label34, "Label34")
+        Me.Label34.ForeColor = System.Drawing.Color.Blue
+        Me.Label34.Name = "Label34"
+        '
+        'Label36
+        '
+        resources.ApplyResources(Me.Label36, "Label36")
+        Me.Label36.ForeColor = System.Drawing.Color.Blue
+        Me.Label36.Name = "Label36"
+        '
+        'Label38
+        '
+        resources.ApplyResources(Me.Label38, "Label38")
+        Me.Label38.ForeColor = System.Drawing.Color.Black
+        Me.Label38.Name = "Label38"
+        '
+        'Label39
+        '
+        resources.ApplyResources(Me.Label39, "Label39")
+        Me.Label39.ForeColor = System.Drawing.Color.Black
+        Me.Label39.Name = "Label39"
+        '
+        'Label40
+        '
+        resources.ApplyResources(Me.Label40, "Label40")
+        Me.Label40.ForeColor = System.Drawing.Color.Black
+        Me.Label40.Name = "Label40"
+        '
+        'Label41
+        '
+        resources.ApplyResources(Me.Label41, "Label41")
+        Me.Label41.ForeColor = System.Drawing.Color.Black
+        Me.Label41.Name = "Label41"
         '
         'NumericUpDown12
         '
@@ -728,8 +969,14 @@ Partial Class Frm_Engine
         '
         Me.Panel5.Controls.Add(Me.CheckBox1)
         Me.Panel5.Controls.Add(Me.NumericUpDown1)
+        Me.Panel5.Controls.Add(Me.Label23)
         resources.ApplyResources(Me.Panel5, "Panel5")
         Me.Panel5.Name = "Panel5"
+        '
+        'Label23
+        '
+        resources.ApplyResources(Me.Label23, "Label23")
+        Me.Label23.Name = "Label23"
         '
         'CheckBox1
         '
@@ -765,8 +1012,29 @@ Partial Class Frm_Engine
         Me.Panel11.Controls.Add(Me.NumericUpDown10)
         Me.Panel11.Controls.Add(Me.TrackBar5)
         Me.Panel11.Controls.Add(Me.Label27)
+        Me.Panel11.Controls.Add(Me.Label26)
+        Me.Panel11.Controls.Add(Me.Label28)
+        Me.Panel11.Controls.Add(Me.Label29)
         resources.ApplyResources(Me.Panel11, "Panel11")
         Me.Panel11.Name = "Panel11"
+        '
+        'Label26
+        '
+        resources.ApplyResources(Me.Label26, "Label26")
+        Me.Label26.ForeColor = System.Drawing.Color.Blue
+        Me.Label26.Name = "Label26"
+        '
+        'Label28
+        '
+        resources.ApplyResources(Me.Label28, "Label28")
+        Me.Label28.ForeColor = System.Drawing.Color.Black
+        Me.Label28.Name = "Label28"
+        '
+        'Label29
+        '
+        resources.ApplyResources(Me.Label29, "Label29")
+        Me.Label29.ForeColor = System.Drawing.Color.Black
+        Me.Label29.Name = "Label29"
         '
         'NumericUpDown10
         '
@@ -795,8 +1063,29 @@ Partial Class Frm_Engine
         Me.Panel10.Controls.Add(Me.NumericUpDown9)
         Me.Panel10.Controls.Add(Me.TrackBar4)
         Me.Panel10.Controls.Add(Me.Label21)
+        Me.Panel10.Controls.Add(Me.Label20)
+        Me.Panel10.Controls.Add(Me.Label22)
+        Me.Panel10.Controls.Add(Me.Label25)
         resources.ApplyResources(Me.Panel10, "Panel10")
         Me.Panel10.Name = "Panel10"
+        '
+        'Label20
+        '
+        resources.ApplyResources(Me.Label20, "Label20")
+        Me.Label20.ForeColor = System.Drawing.Color.Blue
+        Me.Label20.Name = "Label20"
+        '
+        'Label22
+        '
+        resources.ApplyResources(Me.Label22, "Label22")
+        Me.Label22.ForeColor = System.Drawing.Color.Black
+        Me.Label22.Name = "Label22"
+        '
+        'Label25
+        '
+        resources.ApplyResources(Me.Label25, "Label25")
+        Me.Label25.ForeColor = System.Drawing.Color.Black
+        Me.Label25.Name = "Label25"
         '
         'NumericUpDown9
         '
@@ -822,8 +1111,21 @@ Partial Class Frm_Engine
         'Panel9
         '
         Me.Panel9.Controls.Add(Me.NumericUpDown8)
+        Me.Panel9.Controls.Add(Me.Label19)
+        Me.Panel9.Controls.Add(Me.Label18)
         resources.ApplyResources(Me.Panel9, "Panel9")
         Me.Panel9.Name = "Panel9"
+        '
+        'Label19
+        '
+        resources.ApplyResources(Me.Label19, "Label19")
+        Me.Label19.ForeColor = System.Drawing.Color.Black
+        Me.Label19.Name = "Label19"
+        '
+        'Label18
+        '
+        resources.ApplyResources(Me.Label18, "Label18")
+        Me.Label18.Name = "Label18"
         '
         'NumericUpDown8
         '
@@ -851,8 +1153,22 @@ Partial Class Frm_Engine
         '
         Me.Panel6.Controls.Add(Me.ComboBox2)
         Me.Panel6.Controls.Add(Me.ComboBox1)
+        Me.Panel6.Controls.Add(Me.Label15)
+        Me.Panel6.Controls.Add(Me.Label1)
         resources.ApplyResources(Me.Panel6, "Panel6")
         Me.Panel6.Name = "Panel6"
+        '
+        'Label15
+        '
+        resources.ApplyResources(Me.Label15, "Label15")
+        Me.Label15.ForeColor = System.Drawing.Color.Black
+        Me.Label15.Name = "Label15"
+        '
+        'Label1
+        '
+        resources.ApplyResources(Me.Label1, "Label1")
+        Me.Label1.ForeColor = System.Drawing.Color.Black
+        Me.Label1.Name = "Label1"
         '
         'ComboBox2
         '
@@ -884,16 +1200,79 @@ Partial Class Frm_Engine
         Me.Panel1.Controls.Add(Me.Label42)
         Me.Panel1.Controls.Add(Me.TrackBar2)
         Me.Panel1.Controls.Add(Me.TrackBar1)
+        Me.Panel1.Controls.Add(Me.Label59)
+        Me.Panel1.Controls.Add(Me.Label58)
+        Me.Panel1.Controls.Add(Me.Label3)
+        Me.Panel1.Controls.Add(Me.Label4)
+        Me.Panel1.Controls.Add(Me.Label6)
+        Me.Panel1.Controls.Add(Me.Label2)
         resources.ApplyResources(Me.Panel1, "Panel1")
         Me.Panel1.Name = "Panel1"
+        '
+        'Label59
+        '
+        resources.ApplyResources(Me.Label59, "Label59")
+        Me.Label59.ForeColor = System.Drawing.Color.Blue
+        Me.Label59.Name = "Label59"
+        '
+        'Label58
+        '
+        resources.ApplyResources(Me.Label58, "Label58")
+        Me.Label58.ForeColor = System.Drawing.Color.Blue
+        Me.Label58.Name = "Label58"
+        '
+        'Label3
+        '
+        resources.ApplyResources(Me.Label3, "Label3")
+        Me.Label3.ForeColor = System.Drawing.Color.Black
+        Me.Label3.Name = "Label3"
+        '
+        'Label4
+        '
+        resources.ApplyResources(Me.Label4, "Label4")
+        Me.Label4.ForeColor = System.Drawing.Color.Black
+        Me.Label4.Name = "Label4"
+        '
+        'Label6
+        '
+        resources.ApplyResources(Me.Label6, "Label6")
+        Me.Label6.ForeColor = System.Drawing.Color.Black
+        Me.Label6.Name = "Label6"
+        '
+        'Label2
+        '
+        resources.ApplyResources(Me.Label2, "Label2")
+        Me.Label2.ForeColor = System.Drawing.Color.Black
+        Me.Label2.Name = "Label2"
         '
         'Panel7
         '
         Me.Panel7.Controls.Add(Me.NumericUpDown5)
         Me.Panel7.Controls.Add(Me.TrackBar3)
         Me.Panel7.Controls.Add(Me.Label7)
+        Me.Panel7.Controls.Add(Me.Label5)
+        Me.Panel7.Controls.Add(Me.Label14)
+        Me.Panel7.Controls.Add(Me.Label9)
         resources.ApplyResources(Me.Panel7, "Panel7")
         Me.Panel7.Name = "Panel7"
+        '
+        'Label5
+        '
+        resources.ApplyResources(Me.Label5, "Label5")
+        Me.Label5.ForeColor = System.Drawing.Color.Blue
+        Me.Label5.Name = "Label5"
+        '
+        'Label14
+        '
+        resources.ApplyResources(Me.Label14, "Label14")
+        Me.Label14.ForeColor = System.Drawing.Color.Black
+        Me.Label14.Name = "Label14"
+        '
+        'Label9
+        '
+        resources.ApplyResources(Me.Label9, "Label9")
+        Me.Label9.ForeColor = System.Drawing.Color.Black
+        Me.Label9.Name = "Label9"
         '
         'NumericUpDown5
         '
@@ -1057,4 +1436,52 @@ Partial Class Frm_Engine
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
 End Class

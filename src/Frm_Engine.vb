@@ -294,14 +294,14 @@ Partial Public Class Frm_Engine
             sucessIndex = 2
         End If
     End Sub
-    Private Sub GroupBox11_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GroupBox11_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupBox11.MouseLeave
         ' Keeps at least one start mode checked by falling back to CheckBox9, which is mode 0.
         If CheckBox10.Checked = False And CheckBox9.Checked = False Then
             CheckBox9.Checked = True
         End If
     End Sub
 
-    Private Sub CheckBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.Click, CheckBox3.Click
         ' While CheckBox3 is on, CheckBox1 is forced back on. SpeedFlag and NumericUpDown1 are
         ' then left as they were.
         If CheckBox3.Checked = True Then
@@ -336,7 +336,10 @@ Partial Public Class Frm_Engine
         GroupBox1.Enabled = CheckBox3.Checked
     End Sub
 
-    Private Sub MultiNumericUpDown_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MultiNumericUpDown_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown3.ValueChanged, NumericUpDown4.ValueChanged, NumericUpDown5.ValueChanged, NumericUpDown6.ValueChanged, NumericUpDown7.ValueChanged, NumericUpDown9.ValueChanged, NumericUpDown10.ValueChanged, NumericUpDown11.ValueChanged, NumericUpDown12.ValueChanged, NumericUpDown13.ValueChanged, NumericUpDown14.ValueChanged, NumericUpDown15.ValueChanged, NumericUpDown16.ValueChanged
+        ' Mono's TrackBar checks its range even between BeginInit and EndInit, so the designer's
+        ' values are not mirrored while the page is being built.
+        If Not IsHandleCreated Then Exit Sub
         Dim currentControl As NumericUpDown = CType(sender, NumericUpDown)
         ' Dispatch is by control Name, so renaming a box makes its slider stop following without
         ' any error. TrackBar.Value throws if the number is outside the slider's Minimum–Maximum,

@@ -215,7 +215,7 @@ Partial Public Class Frm_Engine_9000A
         If CheckBox10.Checked = True And CheckBox9.Checked = False Then sucessIndex = 1
         If CheckBox10.Checked = True And CheckBox9.Checked = True Then sucessIndex = 2
     End Sub
-    Private Sub GroupBox11_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GroupBox11_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupBox11.MouseLeave
         ' Falls back to mode 0 by checking CheckBox9 whenever the pointer leaves with both boxes
         ' clear.
         If CheckBox10.Checked = False And CheckBox9.Checked = False Then
@@ -227,7 +227,7 @@ Partial Public Class Frm_Engine_9000A
     ''' left as it is. With CheckBox3 off, CheckBox1 drives SpeedFlag and NumericUpDown1, and panels
     ''' 6 and 8-11 are disabled.
     ''' </summary>
-    Private Sub CheckBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.Click, CheckBox3.Click
         If CheckBox3.Checked = True Then
             Panel6.Enabled = True
             CheckBox1.Checked = True
@@ -256,12 +256,14 @@ Partial Public Class Frm_Engine_9000A
         ' GroupBox1 follows CheckBox3 in both branches.
         GroupBox1.Enabled = CheckBox3.Checked
     End Sub
-    Private Sub MultiNumericUpDown_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MultiNumericUpDown_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown3.ValueChanged, NumericUpDown4.ValueChanged, NumericUpDown5.ValueChanged, NumericUpDown6.ValueChanged, NumericUpDown7.ValueChanged, NumericUpDown9.ValueChanged, NumericUpDown10.ValueChanged, NumericUpDown11.ValueChanged, NumericUpDown12.ValueChanged, NumericUpDown13.ValueChanged, NumericUpDown14.ValueChanged, NumericUpDown15.ValueChanged, NumericUpDown16.ValueChanged
+        ' Mono's TrackBar checks its range even between BeginInit and EndInit, so the designer's
+        ' values are not mirrored while the page is being built.
+        If Not IsHandleCreated Then Exit Sub
         Dim objNumericUpDown As NumericUpDown = CType(sender, NumericUpDown)
         ' Dispatch is by control Name string, so a renamed control falls through silently. Setting
         ' TrackBar.Value outside its Minimum to Maximum range throws, so each pair needs matching
-        ' ranges. Setting Value in code raises no Scroll event, so the unit labels are not
-        ' refreshed from here.
+        ' ranges. The slider's ValueChanged then refreshes its unit label.
         Select Case objNumericUpDown.Name
             Case "NumericUpDown3"
                 TrackBar1.Value = NumericUpDown3.Value
@@ -292,11 +294,11 @@ Partial Public Class Frm_Engine_9000A
         End Select
     End Sub
     ''' <summary>
-    ''' Scroll fires only when the user moves a slider. Writing the number box raises its
-    ''' ValueChanged, which writes the same value back to the slider, and the round trip stops
-    ''' there. NumericUpDown.Value also throws outside its own range.
+    ''' Runs on every slider value change, by the user or by ReadValue. Writing the number box
+    ''' raises its ValueChanged, which writes the same value back to the slider, and the round trip
+    ''' stops there. NumericUpDown.Value also throws outside its own range.
     ''' </summary>
-    Private Sub TrackBarObj_Scroll(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TrackBarObj_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackBar1.ValueChanged, TrackBar2.ValueChanged, TrackBar3.ValueChanged, TrackBar4.ValueChanged, TrackBar5.ValueChanged, TrackBar6.ValueChanged, TrackBar7.ValueChanged, TrackBar8.ValueChanged, TrackBar9.ValueChanged, TrackBar10.ValueChanged, TrackBar11.ValueChanged, TrackBar25.ValueChanged, TrackBar26.ValueChanged
         Dim objTrackBar As TrackBar = CType(sender, TrackBar)
 
         Select Case objTrackBar.Name

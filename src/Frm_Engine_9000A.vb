@@ -22,7 +22,7 @@ Partial Public Class Frm_Engine_9000A
  ''' A flag of 1 reads, 2 writes, and anything else does nothing. The flag is reset to 0 afterwards,
  ''' so each request runs once per enabled change.
  ''' </summary>
- Private Sub Frm_Engine_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+ Private Sub Frm_Engine_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
     If ReadWriteFlag = 1 Then
       ReadValue()
     ElseIf ReadWriteFlag = 2 Then
@@ -31,7 +31,7 @@ Partial Public Class Frm_Engine_9000A
     ReadWriteFlag = 0
   End Sub
 
-  Private Sub Frm_Engine_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+  Private Sub Frm_Engine_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
     ' At least one start-success condition must be set before writing. Speed is chosen when
     ' neither is checked.
     If CheckBox10.Checked = False And CheckBox9.Checked = False Then
@@ -179,7 +179,7 @@ Partial Public Class Frm_Engine_9000A
     End If
 
   End Sub
-  Private Sub Frm_Engine_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub Frm_Engine_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     Call InitForm()
     ComboBox2.Items.AddRange(SPN_C)
 
@@ -252,7 +252,7 @@ Partial Public Class Frm_Engine_9000A
 
   End Sub
 
-  Private Sub CheckBox9_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub CheckBox9_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox9.CheckedChanged
     ' When flywheel teeth is unchecked and the first engine type is selected, speed cannot be a
     ' start condition and is forced off. This also undoes the check set by the close handler.
     ' Setting Checked here raises this handler again once, with the same result.
@@ -265,7 +265,7 @@ Partial Public Class Frm_Engine_9000A
     Call startIndex()
   End Sub
 
-  Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox10.CheckedChanged
     ' Panels 4 and 7 hold the oil-pressure settings and are usable only while that condition is
     ' checked.
     Panel4.Enabled = CheckBox10.Checked
@@ -273,7 +273,7 @@ Partial Public Class Frm_Engine_9000A
     Call startIndex()
   End Sub
 
-  Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+  Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
     ' Engine type index 13 uses different names for CheckBox22 and CheckBox25. Every other index
     ' restores the standard names.
     If ComboBox1.SelectedIndex = 13 Then

@@ -159,14 +159,14 @@ Partial Public Class Frm_Engine_9000S
     ''' <summary>
     ''' Forces CheckBox9 on when both boxes are clear, so startIndex always finds a case.
     ''' </summary>
-    Private Sub GroupBox11_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GroupBox11_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupBox11.MouseLeave
         If CheckBox10.Checked = False And CheckBox9.Checked = False Then
             CheckBox9.Checked = True
         End If
 
     End Sub
 #End Region
-    Private Sub CheckBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.Click, CheckBox3.Click
         ' While CheckBox3 is checked, CheckBox1 is forced on and every panel is enabled. SpeedFlag
         ' is not updated in this branch.
         If CheckBox3.Checked Then
@@ -201,7 +201,10 @@ Partial Public Class Frm_Engine_9000S
     ''' Matches the sender by its Name string, so renaming a control stops its track bar from
     ''' following with no error. NumericUpDown8 has no track bar here.
     ''' </summary>
-    Private Sub MultiNumericUpDown_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MultiNumericUpDown_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown3.ValueChanged, NumericUpDown4.ValueChanged, NumericUpDown5.ValueChanged, NumericUpDown6.ValueChanged, NumericUpDown7.ValueChanged, NumericUpDown9.ValueChanged, NumericUpDown10.ValueChanged, NumericUpDown11.ValueChanged, NumericUpDown12.ValueChanged, NumericUpDown13.ValueChanged, NumericUpDown14.ValueChanged, NumericUpDown15.ValueChanged, NumericUpDown16.ValueChanged
+        ' Mono's TrackBar checks its range even between BeginInit and EndInit, so the designer's
+        ' values are not mirrored while the page is being built.
+        If Not IsHandleCreated Then Exit Sub
         Dim obj As NumericUpDown = CType(sender, NumericUpDown)
         Dim str As String = obj.Name
         If str = "NumericUpDown3" Then
@@ -239,11 +242,11 @@ Partial Public Class Frm_Engine_9000S
 
     End Sub
     ''' <summary>
-    ''' Setting the spin box value raises its ValueChanged, which writes the same value back to the
-    ''' track bar. Scroll is raised only by user movement, so this does not loop. Labels are
-    ''' refreshed only here, not when the spin box changes.
+    ''' Runs on every track bar value change, by the user or by ReadValue. Setting the spin box
+    ''' value raises its ValueChanged, which writes the same value back to the track bar; an
+    ''' unchanged value raises nothing, so this does not loop.
     ''' </summary>
-    Private Sub TrackBarObj_Scroll(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TrackBarObj_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackBar1.ValueChanged, TrackBar2.ValueChanged, TrackBar3.ValueChanged, TrackBar4.ValueChanged, TrackBar5.ValueChanged, TrackBar6.ValueChanged, TrackBar7.ValueChanged, TrackBar8.ValueChanged, TrackBar9.ValueChanged, TrackBar10.ValueChanged, TrackBar11.ValueChanged, TrackBar25.ValueChanged, TrackBar26.ValueChanged
         Dim obj As TrackBar = CType(sender, TrackBar)
         Dim str As String = obj.Name
         If str = "TrackBar1" Then

@@ -100,7 +100,7 @@ Partial Public Class Frm_Engine_9000S
     ''' saves them. It is cleared afterwards, so later enable changes do nothing until the flag is
     ''' set again.
     ''' </summary>
-    Private Sub Frm_Engine_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Engine_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         Select Case ReadWriteFlag
             Case 1
                 ReadValue()
@@ -111,7 +111,7 @@ Partial Public Class Frm_Engine_9000S
         ReadWriteFlag = 0
     End Sub
 
-    Private Sub Frm_Engine_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Engine_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' At least one crank-success condition must be selected. If neither oil pressure nor speed
         ' is ticked, speed is forced on before the values are saved.
         If (CheckBox10.Checked = False And CheckBox9.Checked = False) Then
@@ -353,7 +353,7 @@ Partial Public Class Frm_Engine_9000S
     ''' before ReadValue. Setting SelectedIndex or Value outside the current range throws, and
     ''' ReadValue would then stop at that control.
     ''' </summary>
-    Private Sub Frm_Engine_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Engine_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         InitForm()
 
         ComboBox2.Items.AddRange(SPN_C)
@@ -448,7 +448,7 @@ Partial Public Class Frm_Engine_9000S
     ''' CheckBox1, so it cannot stay ticked. Re-setting Checked raises this handler again, but the
     ''' second pass changes nothing, so there is no loop.
     ''' </summary>
-    Private Sub CheckBox9_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox9_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox9.CheckedChanged
         If CheckBox1.Checked = False And ComboBox1.SelectedIndex = 0 Then
             CheckBox9.Checked = CheckBox1.Checked
         End If
@@ -458,7 +458,7 @@ Partial Public Class Frm_Engine_9000S
         startIndex()
     End Sub
 
-    Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox10.CheckedChanged
         ' The oil-pressure condition governs both Panel4 and Panel7, so they are enabled and
         ' disabled together.
         Panel4.Enabled = CheckBox10.Checked
@@ -466,7 +466,7 @@ Partial Public Class Frm_Engine_9000S
         startIndex()
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' Engine type index 13 uses different captions for CheckBox22 and CheckBox25. All other
         ' types use the defaults. This handler overrides the captions set in InitForm, so whatever
         ' type ReadValue loads decides the final text.

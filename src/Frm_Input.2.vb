@@ -45,7 +45,7 @@ Partial Class Frm_Input
 #End Region
 
 #Region "控件事件"
-  Private Sub ComboBoxNum_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub ComboBoxNum_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged, ComboBox32.SelectedIndexChanged, ComboBox7.SelectedIndexChanged, ComboBox12.SelectedIndexChanged, ComboBox17.SelectedIndexChanged, ComboBox22.SelectedIndexChanged, ComboBox27.SelectedIndexChanged, ComboBox37.SelectedIndexChanged
     Dim ComboBoxNum As ComboBox = CType(sender, ComboBox)
     ' If the sender's name matches no case, i stays 0 and the check below uses channel 0's slot.
     Dim i As Byte
@@ -364,7 +364,7 @@ Partial Class Frm_Input
   ''' <summary>
   ''' Clearing the placeholder on click lets the user type. Either language's placeholder counts.
   ''' </summary>
-  Private Sub ComboBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub ComboBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.Click, ComboBox31.Click, ComboBox6.Click, ComboBox11.Click, ComboBox16.Click, ComboBox21.Click, ComboBox26.Click, ComboBox36.Click
     Dim Comtxt As ComboBox = CType(sender, ComboBox)
     If Comtxt.Text <> info_Text_C(47) And Comtxt.Text <> info_Text_E(47) Then 'V1.4.39 中英兼容
       Exit Sub
@@ -372,7 +372,7 @@ Partial Class Frm_Input
     Comtxt.Text = ""
     Comtxt.ForeColor = Color.Black
   End Sub
-  Private Sub ComboBox41_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub ComboBox41_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox41.Click, ComboBox42.Click, ComboBox43.Click, ComboBox44.Click, ComboBox45.Click, ComboBox46.Click, ComboBox47.Click, ComboBox48.Click
     Dim Comtxt As ComboBox = CType(sender, ComboBox)
     If Comtxt.Text <> info_Text_C(47) And Comtxt.Text <> info_Text_E(47) Then 'V1.4.39 中英兼容
       Exit Sub
@@ -380,21 +380,21 @@ Partial Class Frm_Input
     Comtxt.Text = ""
     Comtxt.ForeColor = Color.Black
   End Sub
-  Private Sub ComboBox1_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+  Private Sub ComboBox1_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ComboBox1.KeyUp, ComboBox31.KeyUp, ComboBox6.KeyUp, ComboBox11.KeyUp, ComboBox16.KeyUp, ComboBox21.KeyUp, ComboBox26.KeyUp, ComboBox36.KeyUp
     Dim ComTxt As ComboBox = CType(sender, ComboBox)
     ' If the filtered text differs, assigning it raises TextChanged, so the 20-byte limit is
     ' checked again.
     ComTxt.Text = Str_sd(ComTxt.Text, True)
   End Sub
-  Private Sub ComboBox41_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+  Private Sub ComboBox41_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ComboBox41.KeyUp, ComboBox42.KeyUp, ComboBox43.KeyUp, ComboBox44.KeyUp, ComboBox45.KeyUp, ComboBox46.KeyUp, ComboBox47.KeyUp, ComboBox48.KeyUp
     Dim ComTxt As ComboBox = CType(sender, ComboBox)
     ComTxt.Text = Str_sd(ComTxt.Text, True)
   End Sub
-  Private Sub ComboBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+  Private Sub ComboBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ComboBox1.MouseUp, ComboBox31.MouseUp, ComboBox6.MouseUp, ComboBox11.MouseUp, ComboBox16.MouseUp, ComboBox21.MouseUp, ComboBox26.MouseUp, ComboBox36.MouseUp
     Dim ComTxt As ComboBox = CType(sender, ComboBox)
     ComTxt.Text = Str_sd(ComTxt.Text, True)
   End Sub
-  Private Sub ComboBox41_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+  Private Sub ComboBox41_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ComboBox41.MouseUp, ComboBox42.MouseUp, ComboBox43.MouseUp, ComboBox44.MouseUp, ComboBox45.MouseUp, ComboBox46.MouseUp, ComboBox47.MouseUp, ComboBox48.MouseUp
     Dim ComTxt As ComboBox = CType(sender, ComboBox)
     ComTxt.Text = Str_sd(ComTxt.Text, True)
   End Sub
@@ -402,14 +402,14 @@ Partial Class Frm_Input
   ''' An empty field gets the placeholder back in grey (124,124,124). Click and TextChanged
   ''' recognise it by its text, not its color.
   ''' </summary>
-  Private Sub ComboBox1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub ComboBox1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.LostFocus, ComboBox31.LostFocus, ComboBox6.LostFocus, ComboBox11.LostFocus, ComboBox16.LostFocus, ComboBox21.LostFocus, ComboBox26.LostFocus, ComboBox36.LostFocus
     Dim Comtxt As ComboBox = CType(sender, ComboBox)
     If Len(Trim(Comtxt.Text)) = 0 Then
       Comtxt.Text = info_Text_C(47)
       Comtxt.ForeColor = Color.FromArgb(124, 124, 124)
     End If
   End Sub
-  Private Sub ComboBox41_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub ComboBox41_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox41.LostFocus, ComboBox42.LostFocus, ComboBox43.LostFocus, ComboBox44.LostFocus, ComboBox45.LostFocus, ComboBox46.LostFocus, ComboBox47.LostFocus, ComboBox48.LostFocus
     Dim Comtxt As ComboBox = CType(sender, ComboBox)
     If Len(Trim(Comtxt.Text)) = 0 Then
       Comtxt.Text = info_Text_E(47)
@@ -420,7 +420,7 @@ Partial Class Frm_Input
   Private Sub MultiComboBox_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
   End Sub
-  Private Sub ComboBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub ComboBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.TextChanged, ComboBox31.TextChanged, ComboBox6.TextChanged, ComboBox11.TextChanged, ComboBox16.TextChanged, ComboBox21.TextChanged, ComboBox26.TextChanged, ComboBox36.TextChanged, ComboBox41.TextChanged, ComboBox42.TextChanged, ComboBox43.TextChanged, ComboBox44.TextChanged, ComboBox45.TextChanged, ComboBox46.TextChanged, ComboBox47.TextChanged, ComboBox48.TextChanged
     Dim Comtxt As ComboBox = CType(sender, ComboBox)
     ' The placeholder is exempt so it is never cut by the 20-byte limit.
     If Comtxt.Text <> info_Text_C(47) And Comtxt.Text <> info_Text_E(47) Then Common.ChkTxtMaxByte(Comtxt, 20) 'V1.4.31

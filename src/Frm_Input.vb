@@ -79,6 +79,44 @@ Partial Class Frm_Input
     Friend WithEvents ComboBox43 As System.Windows.Forms.ComboBox
     Friend WithEvents ComboBox41 As System.Windows.Forms.ComboBox
 
+    ''' <summary>
+    ''' Input records are six words from 483 (inputs 1-18, EVRILIN_PY4), 1249 (DIN16-1, PY7) and
+    ''' 2129 (DIN16-2, PY11); pages start at input 1/9/17, 21/29 and 41/49. selectindex gets the
+    ''' function of all 50 inputs (slots 0-17, 18-33, 34-49) for the duplicate check.
+    ''' </summary>
+    Private Sub Frm_Input_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim Bases As Integer() = {EVRILIN_PY4, EVRILIN_PY7, EVRILIN_PY11}
+        Dim C As Boolean = (InitValue(1) = 0)
+        Dim Lists As String()() = {If(InitValue(0) = "EVRILINA", If(C, Input_EVRILINA_C, Input_EVRILINA_E), If(InitValue(0) = "EVRILINS", If(C, Input_EVRILINS_C, Input_EVRILINS_E), If(C, Input_C, Input_E))), _
+                                   If(C, InputAv_C, InputAv_E), If(C, InputRanage_C, InputRanage_E), If(C, Action_C, Action_E)}
+        Dim i, k As Integer
+        Add_Start = Bases(Input_Frm_Num \ 20) + (Input_Frm_Num Mod 20 - 1) * 6
+        ReDim selectindex(49)
+        For i = 0 To 49
+            selectindex(i) = IndataConfig(If(i < 18, Bases(0) + i * 6, If(i < 34, Bases(1) + (i - 18) * 6, Bases(2) + (i - 34) * 6)))
+        Next
+        ' Each channel's function box n is followed by its polarity, arming and action boxes n+1..n+3.
+        For Each n As Integer In {2, 32, 7, 12, 17, 22, 27, 37}
+            For k = 0 To 3
+                CType(Controls.Find("ComboBox" & (n + k), True)(0), ComboBox).Items.AddRange(Lists(k))
+            Next
+        Next
+        ReadValue()
+    End Sub
+
+    Private Sub Frm_Input_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If ReadWriteFlag = 1 Then
+            ReadValue()
+        ElseIf ReadWriteFlag = 2 Then
+            WriteValue()
+        End If
+        ReadWriteFlag = 0
+    End Sub
+
+    Private Sub Frm_Input_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        WriteValue()
+    End Sub
+
     Private Sub ReadValue()
         Dim iL As Byte = 0
         Dim iDatatypeValue As Byte
@@ -363,7 +401,7 @@ Partial Class Frm_Input
     ''' The label is chosen by the slider's Name, so renaming a slider stops its label from
     ''' updating. The value is in tenths of a second, so 25 shows as "2.5s".
     ''' </summary>
-    Private Sub TrackBarNum_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TrackBarNum_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar1.ValueChanged, TrackBar2.ValueChanged, TrackBar3.ValueChanged, TrackBar4.ValueChanged, TrackBar5.ValueChanged, TrackBar6.ValueChanged, TrackBar7.ValueChanged, TrackBar8.ValueChanged
         Dim TrBar As TrackBar
         TrBar = sender
         Dim Datafrom As String

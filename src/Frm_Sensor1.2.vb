@@ -190,7 +190,7 @@ Partial Public Class Frm_Sensor1
     ''' <summary>
     ''' Does nothing while flagcombobox1 is False.
     ''' </summary>
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         If flagcombobox1 = False Then Exit Sub
 
         Sensor_select()

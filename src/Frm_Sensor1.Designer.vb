@@ -33,6 +33,10 @@ Partial Class Frm_Sensor1
         Me.GroupBox6 = New System.Windows.Forms.GroupBox
         Me.CheckBox3 = New System.Windows.Forms.CheckBox
         Me.Panel3 = New System.Windows.Forms.Panel
+        Me.Label16 = New System.Windows.Forms.Label
+        Me.Label14 = New System.Windows.Forms.Label
+        Me.Label47 = New System.Windows.Forms.Label
+        Me.Label29 = New System.Windows.Forms.Label
         Me.NumericUpDown6 = New System.Windows.Forms.NumericUpDown
         Me.Label48 = New System.Windows.Forms.Label
         Me.Label4 = New System.Windows.Forms.Label
@@ -44,6 +48,10 @@ Partial Class Frm_Sensor1
         Me.GroupBox7 = New System.Windows.Forms.GroupBox
         Me.CheckBox1 = New System.Windows.Forms.CheckBox
         Me.Panel4 = New System.Windows.Forms.Panel
+        Me.Label8 = New System.Windows.Forms.Label
+        Me.Label10 = New System.Windows.Forms.Label
+        Me.Label37 = New System.Windows.Forms.Label
+        Me.Label32 = New System.Windows.Forms.Label
         Me.NumericUpDown9 = New System.Windows.Forms.NumericUpDown
         Me.Label38 = New System.Windows.Forms.Label
         Me.Label5 = New System.Windows.Forms.Label
@@ -55,14 +63,23 @@ Partial Class Frm_Sensor1
         Me.GroupBox5 = New System.Windows.Forms.GroupBox
         Me.CheckBox2 = New System.Windows.Forms.CheckBox
         Me.Panel2 = New System.Windows.Forms.Panel
+        Me.Label13 = New System.Windows.Forms.Label
+        Me.Label17 = New System.Windows.Forms.Label
+        Me.Label40 = New System.Windows.Forms.Label
+        Me.Label26 = New System.Windows.Forms.Label
         Me.TrackBar4 = New System.Windows.Forms.TrackBar
         Me.TrackBar5 = New System.Windows.Forms.TrackBar
         Me.GroupBox4 = New System.Windows.Forms.GroupBox
         Me.CheckBox4 = New System.Windows.Forms.CheckBox
         Me.Panel5 = New System.Windows.Forms.Panel
+        Me.Label22 = New System.Windows.Forms.Label
+        Me.Label23 = New System.Windows.Forms.Label
+        Me.Label45 = New System.Windows.Forms.Label
+        Me.Label24 = New System.Windows.Forms.Label
         Me.TrackBar6 = New System.Windows.Forms.TrackBar
         Me.TrackBar7 = New System.Windows.Forms.TrackBar
         Me.GroupBox8 = New System.Windows.Forms.GroupBox
+        Me.Label1 = New System.Windows.Forms.Label
         Me.CheckBox5 = New System.Windows.Forms.CheckBox
         Me.Panel6 = New System.Windows.Forms.Panel
         Me.Label53 = New System.Windows.Forms.Label
@@ -70,6 +87,7 @@ Partial Class Frm_Sensor1
         Me.TextBox1 = New System.Windows.Forms.TextBox
         Me.Label18 = New System.Windows.Forms.Label
         Me.Panel8 = New System.Windows.Forms.Panel
+        Me.Label2 = New System.Windows.Forms.Label
         Me.Button1 = New System.Windows.Forms.Button
         Me.ComboBox3 = New System.Windows.Forms.ComboBox
         Me.ComboBox2 = New System.Windows.Forms.ComboBox
@@ -77,8 +95,12 @@ Partial Class Frm_Sensor1
         Me.ComboBox1 = New System.Windows.Forms.ComboBox
         Me.Panel7 = New System.Windows.Forms.Panel
         Me.Panel10 = New System.Windows.Forms.Panel
+        Me.Label42 = New System.Windows.Forms.Label
+        Me.Label49 = New System.Windows.Forms.Label
+        Me.Label34 = New System.Windows.Forms.Label
         Me.TrackBar8 = New System.Windows.Forms.TrackBar
         Me.Panel11 = New System.Windows.Forms.Panel
+        Me.Label41 = New System.Windows.Forms.Label
         Me.TrackBar9 = New System.Windows.Forms.TrackBar
         Me.Panel1.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
@@ -163,7 +185,35 @@ Partial Class Frm_Sensor1
         Me.Panel3.Controls.Add(Me.TrackBar15)
         Me.Panel3.Controls.Add(Me.TrackBar16)
         Me.Panel3.Controls.Add(Me.Label15)
+        Me.Panel3.Controls.Add(Me.Label16)
+        Me.Panel3.Controls.Add(Me.Label14)
+        Me.Panel3.Controls.Add(Me.Label47)
+        Me.Panel3.Controls.Add(Me.Label29)
         Me.Panel3.Name = "Panel3"
+        '
+        'Label16
+        '
+        resources.ApplyResources(Me.Label16, "Label16")
+        Me.Label16.ForeColor = System.Drawing.Color.Black
+        Me.Label16.Name = "Label16"
+        '
+        'Label14
+        '
+        resources.ApplyResources(Me.Label14, "Label14")
+        Me.Label14.ForeColor = System.Drawing.Color.Black
+        Me.Label14.Name = "Label14"
+        '
+        'Label47
+        '
+        resources.ApplyResources(Me.Label47, "Label47")
+        Me.Label47.ForeColor = System.Drawing.Color.Blue
+        Me.Label47.Name = "Label47"
+        '
+        'Label29
+        '
+        resources.ApplyResources(Me.Label29, "Label29")
+        Me.Label29.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Label29.Name = "Label29"
         '
         'NumericUpDown6
         '
@@ -248,7 +298,35 @@ Partial Class Frm_Sensor1
         Me.Panel4.Controls.Add(Me.TrackBar2)
         Me.Panel4.Controls.Add(Me.TrackBar3)
         Me.Panel4.Controls.Add(Me.Label9)
+        Me.Panel4.Controls.Add(Me.Label8)
+        Me.Panel4.Controls.Add(Me.Label10)
+        Me.Panel4.Controls.Add(Me.Label37)
+        Me.Panel4.Controls.Add(Me.Label32)
         Me.Panel4.Name = "Panel4"
+        '
+        'Label8
+        '
+        resources.ApplyResources(Me.Label8, "Label8")
+        Me.Label8.ForeColor = System.Drawing.Color.Black
+        Me.Label8.Name = "Label8"
+        '
+        'Label10
+        '
+        resources.ApplyResources(Me.Label10, "Label10")
+        Me.Label10.ForeColor = System.Drawing.Color.Black
+        Me.Label10.Name = "Label10"
+        '
+        'Label37
+        '
+        resources.ApplyResources(Me.Label37, "Label37")
+        Me.Label37.ForeColor = System.Drawing.Color.Blue
+        Me.Label37.Name = "Label37"
+        '
+        'Label32
+        '
+        resources.ApplyResources(Me.Label32, "Label32")
+        Me.Label32.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Label32.Name = "Label32"
         '
         'NumericUpDown9
         '
@@ -327,7 +405,35 @@ Partial Class Frm_Sensor1
         resources.ApplyResources(Me.Panel2, "Panel2")
         Me.Panel2.Controls.Add(Me.TrackBar4)
         Me.Panel2.Controls.Add(Me.TrackBar5)
+        Me.Panel2.Controls.Add(Me.Label13)
+        Me.Panel2.Controls.Add(Me.Label17)
+        Me.Panel2.Controls.Add(Me.Label40)
+        Me.Panel2.Controls.Add(Me.Label26)
         Me.Panel2.Name = "Panel2"
+        '
+        'Label13
+        '
+        resources.ApplyResources(Me.Label13, "Label13")
+        Me.Label13.ForeColor = System.Drawing.Color.Black
+        Me.Label13.Name = "Label13"
+        '
+        'Label17
+        '
+        resources.ApplyResources(Me.Label17, "Label17")
+        Me.Label17.ForeColor = System.Drawing.Color.Black
+        Me.Label17.Name = "Label17"
+        '
+        'Label40
+        '
+        resources.ApplyResources(Me.Label40, "Label40")
+        Me.Label40.ForeColor = System.Drawing.Color.Blue
+        Me.Label40.Name = "Label40"
+        '
+        'Label26
+        '
+        resources.ApplyResources(Me.Label26, "Label26")
+        Me.Label26.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Label26.Name = "Label26"
         '
         'TrackBar4
         '
@@ -367,7 +473,35 @@ Partial Class Frm_Sensor1
         resources.ApplyResources(Me.Panel5, "Panel5")
         Me.Panel5.Controls.Add(Me.TrackBar6)
         Me.Panel5.Controls.Add(Me.TrackBar7)
+        Me.Panel5.Controls.Add(Me.Label22)
+        Me.Panel5.Controls.Add(Me.Label23)
+        Me.Panel5.Controls.Add(Me.Label45)
+        Me.Panel5.Controls.Add(Me.Label24)
         Me.Panel5.Name = "Panel5"
+        '
+        'Label22
+        '
+        resources.ApplyResources(Me.Label22, "Label22")
+        Me.Label22.ForeColor = System.Drawing.Color.Black
+        Me.Label22.Name = "Label22"
+        '
+        'Label23
+        '
+        resources.ApplyResources(Me.Label23, "Label23")
+        Me.Label23.ForeColor = System.Drawing.Color.Black
+        Me.Label23.Name = "Label23"
+        '
+        'Label45
+        '
+        resources.ApplyResources(Me.Label45, "Label45")
+        Me.Label45.ForeColor = System.Drawing.Color.Blue
+        Me.Label45.Name = "Label45"
+        '
+        'Label24
+        '
+        resources.ApplyResources(Me.Label24, "Label24")
+        Me.Label24.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Label24.Name = "Label24"
         '
         'TrackBar6
         '
@@ -394,8 +528,15 @@ Partial Class Frm_Sensor1
         Me.GroupBox8.Controls.Add(Me.Panel6)
         Me.GroupBox8.Controls.Add(Me.ComboBox1)
         Me.GroupBox8.Controls.Add(Me.Panel7)
+        Me.GroupBox8.Controls.Add(Me.Label1)
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.TabStop = False
+        '
+        'Label1
+        '
+        resources.ApplyResources(Me.Label1, "Label1")
+        Me.Label1.ForeColor = System.Drawing.Color.Black
+        Me.Label1.Name = "Label1"
         '
         'CheckBox5
         '
@@ -443,7 +584,14 @@ Partial Class Frm_Sensor1
         Me.Panel8.Controls.Add(Me.ComboBox3)
         Me.Panel8.Controls.Add(Me.ComboBox2)
         Me.Panel8.Controls.Add(Me.Label3)
+        Me.Panel8.Controls.Add(Me.Label2)
         Me.Panel8.Name = "Panel8"
+        '
+        'Label2
+        '
+        resources.ApplyResources(Me.Label2, "Label2")
+        Me.Label2.ForeColor = System.Drawing.Color.Black
+        Me.Label2.Name = "Label2"
         '
         'Button1
         '
@@ -491,7 +639,28 @@ Partial Class Frm_Sensor1
         '
         resources.ApplyResources(Me.Panel10, "Panel10")
         Me.Panel10.Controls.Add(Me.TrackBar8)
+        Me.Panel10.Controls.Add(Me.Label42)
+        Me.Panel10.Controls.Add(Me.Label49)
+        Me.Panel10.Controls.Add(Me.Label34)
         Me.Panel10.Name = "Panel10"
+        '
+        'Label42
+        '
+        resources.ApplyResources(Me.Label42, "Label42")
+        Me.Label42.ForeColor = System.Drawing.Color.Blue
+        Me.Label42.Name = "Label42"
+        '
+        'Label49
+        '
+        resources.ApplyResources(Me.Label49, "Label49")
+        Me.Label49.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Label49.Name = "Label49"
+        '
+        'Label34
+        '
+        resources.ApplyResources(Me.Label34, "Label34")
+        Me.Label34.ForeColor = System.Drawing.Color.Black
+        Me.Label34.Name = "Label34"
         '
         'TrackBar8
         '
@@ -506,7 +675,14 @@ Partial Class Frm_Sensor1
         '
         resources.ApplyResources(Me.Panel11, "Panel11")
         Me.Panel11.Controls.Add(Me.TrackBar9)
+        Me.Panel11.Controls.Add(Me.Label41)
         Me.Panel11.Name = "Panel11"
+        '
+        'Label41
+        '
+        resources.ApplyResources(Me.Label41, "Label41")
+        Me.Label41.ForeColor = System.Drawing.Color.Black
+        Me.Label41.Name = "Label41"
         '
         'TrackBar9
         '
@@ -581,4 +757,26 @@ Partial Class Frm_Sensor1
     Friend WithEvents Panel7 As System.Windows.Forms.Panel
     Friend WithEvents Panel10 As System.Windows.Forms.Panel
     Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
 End Class

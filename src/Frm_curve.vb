@@ -25,50 +25,8 @@ Public Class Frm_curve
         FrmMain.Enabled = False
         IsLoad = False
 
-        ' Each band of 20 form numbers maps to its own block of IndataConfig; Sensor_Addr1 is the
-        ' index within the band and 35 or 19 is the block stride. Example: Sensor_Frm_Num 3 gives
-        ' 133 + 2 * 35 = 203. Numbers not covered by any branch, such as 240 to 249, leave
-        ' Sensor_Addr unchanged.
-        If Sensor_Frm_Num < 20 Then
-            Sensor_Addr1 = Sensor_Frm_Num - 1
-            Sensor_Addr = 133 + (Sensor_Addr1 * 35)
-        ElseIf Sensor_Frm_Num < 40 Then
-            Sensor_Addr1 = Sensor_Frm_Num - 21
-            Sensor_Addr = 689 + (Sensor_Addr1 * 35)
-        ElseIf Sensor_Frm_Num < 60 Then
-            Sensor_Addr1 = Sensor_Frm_Num - 41
-            Sensor_Addr = 1569 + (Sensor_Addr1 * 35)
-        ElseIf Sensor_Frm_Num < 80 Then
-            Sensor_Addr1 = Sensor_Frm_Num - 61
-            Sensor_Addr = 2583 + (Sensor_Addr1 * 19)
-        ElseIf Sensor_Frm_Num < 100 Then
-            Sensor_Addr1 = Sensor_Frm_Num - 81
-            Sensor_Addr = 3197 + (Sensor_Addr1 * 19)
-        ElseIf Sensor_Frm_Num < 120 Then
-            Sensor_Addr1 = Sensor_Frm_Num - 101
-            Sensor_Addr = 2893 + (Sensor_Addr1 * 19)
-        ElseIf Sensor_Frm_Num < 140 Then
-            Sensor_Addr1 = Sensor_Frm_Num - 121
-            Sensor_Addr = 3507 + (Sensor_Addr1 * 19)
-        ElseIf Sensor_Frm_Num < 160 Then
-            Sensor_Addr1 = Sensor_Frm_Num - 141
-            Sensor_Addr = 3197 + (Sensor_Addr1 * 19)
-        ElseIf Sensor_Frm_Num < 180 Then
-            Sensor_Addr1 = Sensor_Frm_Num - 161
-            Sensor_Addr = 3811 + (Sensor_Addr1 * 19)
-        ElseIf Sensor_Frm_Num < 200 Then
-            Sensor_Addr1 = Sensor_Frm_Num - 181
-            Sensor_Addr = 3811 + (Sensor_Addr1 * 19)
-        ElseIf Sensor_Frm_Num < 220 Then
-            Sensor_Addr1 = Sensor_Frm_Num - 201
-            Sensor_Addr = 4014 + (Sensor_Addr1 * 19)
-        ElseIf Sensor_Frm_Num < 240 Then
-            Sensor_Addr1 = Sensor_Frm_Num - 221
-            Sensor_Addr = 4217 + (Sensor_Addr1 * 35)
-        ElseIf (Sensor_Frm_Num = 250) Or (Sensor_Frm_Num = 251) Then
-            Sensor_Addr1 = Sensor_Frm_Num - 250
-            Sensor_Addr = 2499 + Sensor_Addr1 * 35
-        End If
+        ' Sensor_Addr is that of the page that opened this editor (Frm_Sensor1 Load), so OK
+        ' writes the curve into that page's block.
 
         ' Button1 is the only place that writes the curve back to IndataConfig. When it is hidden,
         ' the curve can be viewed and edited on screen but not saved.
@@ -737,10 +695,11 @@ Public Class Frm_curve
     End Sub
 
     ''' <summary>
-    ''' Writes the chart's points back to IndataConfig, converting displayed pressure back to kPa.
-    ''' It then sets the combo index and closes the form.
+    ''' Writes the chart's points back to IndataConfig, converting displayed pressure back to kPa
+    ''' and °F back to °C. It then sets the combo index and closes the form.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If Me.AxTChart1.Tools(1).asAnnotation.Text = "°F" Then Button3_Click(Button3, EventArgs.Empty)
 
         If Curve_Type = 1 Then
             ' Psi is converted back to kPa before storing. Example: 14.5 Psi is stored as 14.5 *

@@ -543,9 +543,11 @@ Public Class Frm_curveAIN82
     ''' <summary>
     ''' X is written back to offsets 19..26 and Y to offsets 27..34, at the same index the point has
     ''' in the series. Pressure is always stored in kPa whatever unit is on screen: 145 Psi * 100 /
-    ''' 14.5 = 1000, and 2.5 Bar * 100 = 250. Negative pressure and fuel values are stored as 0.
+    ''' 14.5 = 1000, and 2.5 Bar * 100 = 250. Temperature is stored in °C. Negative pressure and fuel
+    ''' values are stored as 0.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If AxTChart1.Tools(1).asAnnotation.Text = "°F" Then Button3_Click(Button3, EventArgs.Empty)
         Dim i As Byte
         Dim Curve_ID As Boolean
         If Curve_Type = 1 Then

@@ -1,0 +1,127 @@
+Imports System.Linq
+Imports System.Reflection
+
+''' <summary>
+''' Configuration pages opened from the tree the way the user does: they load their words of
+''' IndataConfig, store them back, and the curve editor writes its points into the sensor's block.
+''' </summary>
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class PageTests
+
+    ''' <summary>Answers each message box with OK and notes its text in seen.</summary>
+    Private Shared Function Boxes(seen As List(Of String)) As Timer
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms
+                    If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None Then
+                        seen.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                        f.DialogResult = DialogResult.OK
+                        Exit For
+                    End If
+                Next
+            End Sub
+        tmr.Start()
+        Return tmr
+    End Function
+
+    ''' <summary>Selects the tree node with this tag, as a click on it does.</summary>
+    Private Shared Sub Open(main As FrmMain, tag As Integer)
+        Dim found As TreeNode = Nothing
+        Dim walk As Action(Of TreeNodeCollection) =
+            Sub(nodes)
+                For Each n As TreeNode In nodes
+                    If found Is Nothing AndAlso n.Tag IsNot Nothing AndAlso CInt(n.Tag) = tag Then found = n
+                    walk(n.Nodes)
+                Next
+            End Sub
+        walk(main.TreeView1.Nodes)
+        Assert.That(found, [Is].Not.Null, Hex(tag))
+        main.TreeView1.SelectedNode = found
+        Application.DoEvents()
+    End Sub
+
+    <Test>
+    Public Sub EnginePageKeepsTheConfigurationAndStoresAnEdit()
+        Dim main = StartMain("EVRILIN")
+        Dim seen As New List(Of String)
+        Dim answering = Boxes(seen)
+        Try
+            Dim before = CType(IndataConfig.Clone(), UShort())
+            Open(main, &H101000)
+            Dim page = DirectCast(main.fr, Frm_Engine)
+            Assert.That(page.TrackBar1.Value, [Is].EqualTo(before(20)))
+            Assert.That(page.NumericUpDown3.Value, [Is].EqualTo(before(20)))     ' the slider's number box follows the read
+            ReadWriteFlag = 2                                                  ' the store request, as the program makes it
+            page.Enabled = False
+            page.Enabled = True
+            Assert.That(IndataConfig, [Is].EqualTo(before))
+            page.NumericUpDown4.Value = 95                                     ' load speed, percent of rated speed
+            page.CheckBox25.Checked = True                                     ' bit 5 of the display mask
+            Open(main, &H101100)                                               ' leaving the page stores it
+            Assert.That(IndataConfig(21), [Is].EqualTo(95))
+            Assert.That(IndataConfig(70), [Is].EqualTo(before(70) Or 32))
+            Assert.That(seen, [Is].Empty)
+        Finally
+            answering.Stop()
+            main.Dispose()   ' Close would end the process (FrmMain_FormClosing calls End)
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub CurveEditorWritesTheMovedPointIntoTheSensorBlock()
+        Dim main = StartMain("EVRILIN")
+        Dim seen As New List(Of String)
+        Dim answering = Boxes(seen)
+        Try
+            IndataConfig(133) = 2                                              ' sensor 1: temperature sensor
+            IndataConfig(134) = 2                                              ' on the user curve
+            For i = 0 To 7
+                IndataConfig(133 + 19 + i) = 10 * i                            ' X, ohm
+                IndataConfig(133 + 27 + i) = 100 * i                           ' Y, °C
+            Next
+            Open(main, &H103000)
+            Dim page = DirectCast(main.fr, Frm_Sensor1)
+            page.Button1.PerformClick()
+            Dim editor = Application.OpenForms.OfType(Of Frm_curve).Single()
+            Assert.That(main.Enabled, [Is].False)
+            Assert.That(editor.AxTChart1.Series(0).PointValue(3), [Is].EqualTo(300))
+            editor.NumericUpDown20.Value = 321                                 ' point 4's Y box
+            Assert.That(editor.AxTChart1.Series(0).PointValue(3), [Is].EqualTo(321))
+            editor.Button3.PerformClick()                                      ' unit: °C to °F
+            Assert.That(editor.AxTChart1.Tools(1).asAnnotation.Text, [Is].EqualTo("°F"))
+            Assert.That(editor.AxTChart1.Series(0).PointValue(3), [Is].EqualTo(321 * 1.8 + 32).Within(0.001))
+            Assert.That(editor.AxTChart1.Axis.Left.Maximum, [Is].GreaterThan(700 * 1.8 + 32))
+            editor.Button1.PerformClick()                                      ' OK
+            Assert.That(main.Enabled)
+            Assert.That(IndataConfig(133 + 27 + 3), [Is].EqualTo(321))          ' stored in °C
+            Assert.That(IndataConfig(133 + 27 + 7), [Is].EqualTo(700))
+            Assert.That(IndataConfig(133 + 19 + 3), [Is].EqualTo(30))
+            Assert.That(page.ComboBox2.SelectedIndex, [Is].EqualTo(2))
+            Assert.That(seen, [Is].Empty)
+        Finally
+            answering.Stop()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub Ain8SensorPageUsesTheBlockSentToTheController()
+        Dim main = StartMain("EVRILINA")
+        Dim seen As New List(Of String)
+        Dim answering = Boxes(seen)
+        Try
+            IndataConfig(EVRILIN_PY24 + 3 * 35) = 2                            ' AIN8 sensor 4: temperature sensor
+            Open(main, &H107903)
+            Dim page = DirectCast(main.fr, Frm_Sensor1)
+            Assert.That(page.ComboBox1.SelectedIndex, [Is].EqualTo(2))
+            page.ComboBox1.SelectedIndex = 1
+            Open(main, &H107900)
+            Assert.That(IndataConfig(EVRILIN_PY24 + 3 * 35), [Is].EqualTo(1))
+            Assert.That(seen, [Is].Empty)
+        Finally
+            answering.Stop()
+            main.Dispose()
+        End Try
+    End Sub
+End Class
