@@ -15,11 +15,11 @@ Partial Public Class FrmMain
         Dim j As Integer = 0
         Dim temp As String
         Dim temp2 As String = ""
-        ' One slot per printed line, indexed 0 to 4302. Each register address i is mapped to a
-        ' slot j so that the unused gaps between register blocks leave no blank lines in the
-        ' listing. Slots that are never written stay Nothing and are skipped when the file is
-        ' written.
-        Dim Tempdata(4302) As String
+        ' One slot per printed line, indexed 0 to 4904 (slot of EVRILINA's last label, 5715).
+        ' Each register address i is mapped to a slot j so that the unused gaps between register
+        ' blocks leave no blank lines in the listing. Slots that are never written stay Nothing
+        ' and are skipped when the file is written.
+        Dim Tempdata(4904) As String
         Try
             FileNum = FreeFile()
             ' OpenMode.Output creates the file or truncates an existing one, so each click
@@ -1182,7 +1182,7 @@ nextaddr2:
                 End While
 
             End If
-            ' Print adds no line break, so every line except slot 4302, the upper bound, gets
+            ' Print adds no line break, so every line except slot 4904, the upper bound, gets
             ' vbNewLine appended. If that last slot is empty, the file still ends with a line
             ' break.
             For i = 0 To Tempdata.GetUpperBound(0)

@@ -80,6 +80,7 @@ Partial Public Class FrmMain
                 Display_Output_Costom = False
                 MsgBox(Common.Info(ParaSet.info_Text.打开文件时出错), MsgBoxStyle.Exclamation, Common.Info(ParaSet.info_Text.提示))
                 FileClose(FileNumber)
+                Return
             End Try
 
 
@@ -716,8 +717,8 @@ Partial Public Class FrmMain
             End If
 
         End If
-        ' This runs even when the dialog is cancelled or loading fails, so the tree is always
-        ' rebuilt from the current InitValue(0).
+        ' This runs even when the dialog is cancelled or the data pass fails (a failed header pass
+        ' returns above), so the tree is rebuilt from the current InitValue(0).
         Sensor_Tree_display()
         'treeview refresh
         If InitValue(0) = "EVRILIN" Then

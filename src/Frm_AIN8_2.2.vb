@@ -49,7 +49,7 @@ Partial Public Class Frm_AIN8_2
     Friend WithEvents Label51 As System.Windows.Forms.Label
 
     Private Sub TrackBarNum_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar14.ValueChanged, TrackBar15.ValueChanged, TrackBar16.ValueChanged, _
-     TrackBar1.ValueChanged, TrackBar2.ValueChanged, TrackBar3.ValueChanged, TrackBar4.ValueChanged, TrackBar5.ValueChanged
+     TrackBar1.ValueChanged, TrackBar2.ValueChanged, TrackBar3.ValueChanged, TrackBar4.ValueChanged, TrackBar5.ValueChanged, TrackBar6.ValueChanged, TrackBar7.ValueChanged, TrackBar8.ValueChanged, TrackBar9.ValueChanged
         Dim TrackBar As TrackBar = DirectCast(sender, TrackBar)
 
         Select Case TrackBar.Name

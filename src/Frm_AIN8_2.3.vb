@@ -202,7 +202,7 @@ Partial Public Class Frm_AIN8_2
     ''' While T9Scroll is True, changes in the number boxes are ignored so that a slider-driven
     ''' update is not written back to the slider.
     ''' </summary>
-    Private Sub MultiNumericUpDown_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown7.ValueChanged, NumericUpDown6.ValueChanged, NumericUpDown5.ValueChanged, NumericUpDown10.ValueChanged, NumericUpDown9.ValueChanged, NumericUpDown8.ValueChanged, NumericUpDown4.ValueChanged, NumericUpDown3.ValueChanged, NumericUpDown2.ValueChanged, NumericUpDown1.ValueChanged
+    Private Sub MultiNumericUpDown_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown7.ValueChanged, NumericUpDown6.ValueChanged, NumericUpDown5.ValueChanged, NumericUpDown10.ValueChanged, NumericUpDown9.ValueChanged, NumericUpDown8.ValueChanged, NumericUpDown4.ValueChanged, NumericUpDown3.ValueChanged, NumericUpDown2.ValueChanged, NumericUpDown1.ValueChanged, NumericUpDown11.ValueChanged, NumericUpDown12.ValueChanged
         If (Me.T9Scroll = True) Then
             Return
         End If
@@ -417,6 +417,15 @@ Partial Public Class Frm_AIN8_2
         If Me.TextBox2.Text <> info_Text_C(50) And Me.TextBox2.Text <> info_Text_E(50) Then
             ChkTxtMaxByte(TextBox2, 20)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Opens the AIN8-2 curve editor on this page's range list, as Frm_Sensor1 opens Frm_curve.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Curve_CommBox = ComboBox2
+        Curve_Caption = GroupBox1.Text & " " & ComboBox1.Text
+        Frm_curveAIN82.Show()
     End Sub
 
 End Class

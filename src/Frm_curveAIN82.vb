@@ -408,7 +408,7 @@ Public Class Frm_curveAIN82
                         ' In mA mode Y is derived from X, and row 1 of the table is not read. 4 mA
                         ' maps to 0 and 20 mA maps to TrackBar9.Value. With TrackBar9 at 1000, 12
                         ' mA gives (12 - 4) * 62.5 = 500.
-                        ParaSet.DisCurve.Points(i).Y = (Val(Mid(Edit_OilIn_Curve(0, Temp_Curve_Type), i * 5 + 1, 5)) - 4) * (Frm_Sensor1.TrackBar9.Value / 16)
+                        ParaSet.DisCurve.Points(i).Y = (Val(Mid(Edit_OilIn_Curve(0, Temp_Curve_Type), i * 5 + 1, 5)) - 4) * (Frm_AIN8_2.TrackBar9.Value / 16)
                     Next
                 ElseIf Curve_CommBox.SelectedIndex = 10 Or Curve_CommBox.SelectedIndex = 11 Then
 
@@ -465,7 +465,7 @@ Public Class Frm_curveAIN82
                     Label1.Text = "mA"
                     For i = 0 To 7
                         ParaSet.DisCurve.Points(i).X = Val(Mid(Edit_OilIn_Curve(0, Temp_Curve_Type), i * 5 + 1, 5))
-                        ParaSet.DisCurve.Points(i).Y = (Val(Mid(Edit_OilIn_Curve(0, Temp_Curve_Type), i * 5 + 1, 5)) - 4) * (Frm_Sensor1.TrackBar9.Value / 16)
+                        ParaSet.DisCurve.Points(i).Y = (Val(Mid(Edit_OilIn_Curve(0, Temp_Curve_Type), i * 5 + 1, 5)) - 4) * (Frm_AIN8_2.TrackBar9.Value / 16)
                     Next
                 Else
                     For i = 0 To 7
@@ -494,7 +494,7 @@ Public Class Frm_curveAIN82
                 If Curve_CommBox.SelectedIndex = 10 And Sensor_Frm_Num > 220 Then
                     For i = 0 To 7
                         ParaSet.DisCurve.Points(i).X = Val(Mid(Edit_TemIn_Curve(0, Temp_Curve_Type), i * 5 + 1, 5))
-                        ParaSet.DisCurve.Points(i).Y = (Val(Mid(Edit_TemIn_Curve(0, Temp_Curve_Type), i * 5 + 1, 5)) - 4) * (Frm_Sensor1.TrackBar9.Value / 16)
+                        ParaSet.DisCurve.Points(i).Y = (Val(Mid(Edit_TemIn_Curve(0, Temp_Curve_Type), i * 5 + 1, 5)) - 4) * (Frm_AIN8_2.TrackBar9.Value / 16)
                     Next
                 Else
                     For i = 0 To 7
@@ -517,7 +517,7 @@ Public Class Frm_curveAIN82
                     Label1.Text = "mA"
                     For i = 0 To 7
                         ParaSet.DisCurve.Points(i).X = Val(Mid(Edit_FuelIn_Curve(0, Temp_Curve_Type), i * 5 + 1, 5))
-                        ParaSet.DisCurve.Points(i).Y = (Val(Mid(Edit_FuelIn_Curve(0, Temp_Curve_Type), i * 5 + 1, 5)) - 4) * (Frm_Sensor1.TrackBar9.Value / 16)
+                        ParaSet.DisCurve.Points(i).Y = (Val(Mid(Edit_FuelIn_Curve(0, Temp_Curve_Type), i * 5 + 1, 5)) - 4) * (Frm_AIN8_2.TrackBar9.Value / 16)
                     Next
                 Else
                     For i = 0 To 7

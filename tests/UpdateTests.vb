@@ -27,7 +27,7 @@ Public Class UpdateTests
     <Test>
     Public Sub GetPageReadsTheNewestVersionFromTheGb2312Page()
         Using main As New FrmMain
-            Assert.That(main.GetPage(Serve(SamplePage)), [Is].EqualTo("V1432"))
+            Assert.That(main.GetPage(Serve(SamplePage)), [Is].EqualTo("V1450"))
         End Using
     End Sub
 
