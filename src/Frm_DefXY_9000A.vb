@@ -20,7 +20,7 @@ Public Class Frm_DefXY_9000A
         ReadWriteFlag = 0
     End Sub
 
-    Private Sub Frm_DefXY_9000A_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_DefXY_9000A_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         WriteConfigGrid(Panel1)                                                 '关闭时写回
     End Sub
 End Class

@@ -20,7 +20,7 @@ Public Class Frm_Out_Relay
         ReadWriteFlag = 0
     End Sub
 
-    Private Sub Frm_Out_Relay_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Out_Relay_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         WriteConfigGrid(Panel1)                                                 '关闭时写回
     End Sub
 End Class
