@@ -124,4 +124,22 @@ Public Class PageTests
             main.Dispose()
         End Try
     End Sub
+
+    <Test>
+    Public Sub PowerPageShowsThresholdsAsVoltsAndStoresAnEdit()
+        Dim main = StartMain("EVRILINA")
+        Try
+            IndataConfig(39) = 240                          ' rated 24.0 V, in tenths
+            IndataConfig(40) = 125                          ' a threshold in percent
+            Open(main, &H101101)
+            Dim page = DirectCast(main.fr, Frm_Bat_9000A)
+            Assert.That(page.EditConfig_3.CView, [Is].EqualTo("125%(30.0V)"))
+            page.EditConfig_3.CValue = 110
+            Assert.That(page.EditConfig_3.CView, [Is].EqualTo("110%(26.4V)"))
+            Open(main, &H100000)
+            Assert.That(IndataConfig(40), [Is].EqualTo(110))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
 End Class
