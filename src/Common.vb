@@ -635,7 +635,7 @@ err_:
         Dim SendData(), ComData() As Byte
         Dim FinalAddr As UInt16 = 0
         Dim SensorData As UInt16 = 0
-        Dim nowByteNum As UInt16
+        Dim nowByteNum, FrameLen As UInt16
         Dim MaxData As UInt16
         Dim RevDataFinished As Boolean
         Dim ComStr As String
@@ -730,7 +730,7 @@ err_:
 
                 If ByteNum = 0 Then Return RevDataFinished
 
-                nowByteNum = ByteNum
+                FrameLen = ByteNum
                 If isEncrypted = True Then
                     If ByteNum Mod 16 = 0 Then
                         ByteNum = (ByteNum \ 16) * 16
@@ -764,7 +764,7 @@ err_:
                 End If
 
                 If isEncrypted = True Then
-                    ByteNum = nowByteNum
+                    ByteNum = FrameLen
                     ComData = NativeMethods.decode(ComData, ByteNum)
                 End If
 
@@ -835,7 +835,7 @@ EndSub:
         Dim SendData(), ComData() As Byte
         Dim FinalAddr As UInt16 = 0
         Dim SensorData As UInt16 = 0
-        Dim nowByteNum As UInt16
+        Dim nowByteNum, FrameLen As UInt16
         Dim MaxData As UInt16
         Dim RevDataFinished As Boolean
         Dim ComStr As String
@@ -929,7 +929,7 @@ EndSub:
 
                 If ByteNum = 0 Then Return RevDataFinished
 
-                nowByteNum = ByteNum
+                FrameLen = ByteNum
                 If isEncrypted = True Then
                     If ByteNum Mod 16 = 0 Then
                         ByteNum = (ByteNum \ 16) * 16
@@ -963,7 +963,7 @@ EndSub:
                 End If
 
                 If isEncrypted = True Then
-                    ByteNum = nowByteNum
+                    ByteNum = FrameLen
                     ComData = NativeMethods.decode(ComData, ByteNum)
                 End If
 

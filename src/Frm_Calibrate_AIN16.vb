@@ -45,7 +45,8 @@ Public Class Frm_Calibrate_AIN16
 
     Private Sub TmrDisplay_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmrDisplay.Tick
         Dim i, n As Integer
-        If ComData_Err Or Com_Err Then Exit Sub
+        ' 连的是控制器（不是直接连的扩展模块）时 EVRILIN_Main 不读这些寄存器，RealTimeData 里是控制器的数据。
+        If ComData_Err Or Com_Err Or ControlType = 9000 Or ControlType = 9010 Or ControlType = 9030 Or ControlType = 9060 Or ControlType = 560 Then Exit Sub
         n = DataCount()
         If ListBox1.Items.Count <> n Then
             ListBox1.Items.Clear()
