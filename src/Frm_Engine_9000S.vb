@@ -601,7 +601,7 @@ Partial Public Class Frm_Engine_9000S
 
             CheckBox6.Checked = (abyte >> 0) Mod 2 <> 0
             CheckBox7.Checked = (abyte >> 1) Mod 2 <> 0
-            CheckBox8.Checked = (abyte >> 1) Mod 2 <> 0
+            CheckBox8.Checked = (abyte >> 2) Mod 2 <> 0
 
 
         Catch ex As Exception

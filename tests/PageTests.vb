@@ -142,4 +142,17 @@ Public Class PageTests
             main.Dispose()
         End Try
     End Sub
+
+    <Test>
+    Public Sub EvrilinsEnginePageReadsEachOptionBitOfWord72()
+        Dim main = StartMain("EVRILINS")
+        Try
+            IndataConfig(72) = 4                            ' bit 2 alone: CheckBox8, as WriteValue stores it
+            Open(main, &H101000)
+            Dim page = DirectCast(main.fr, Frm_Engine_9000S)
+            Assert.That({page.CheckBox6.Checked, page.CheckBox7.Checked, page.CheckBox8.Checked}, [Is].EqualTo({False, False, True}))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
 End Class
