@@ -7,24 +7,6 @@ Imports System.Reflection
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class LinkTests
 
-    ''' <summary>Answers each message box the program shows (OK unless reply says otherwise) and notes its text in seen.</summary>
-    Private Shared Function Boxes(seen As List(Of String), Optional reply As Func(Of String, DialogResult) = Nothing) As Timer
-        Dim tmr As New Timer With {.Interval = 100}
-        AddHandler tmr.Tick,
-            Sub()
-                For Each f As Form In Application.OpenForms
-                    If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None Then
-                        Dim text = CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-                        seen.Add(text)
-                        f.DialogResult = If(reply Is Nothing, DialogResult.OK, reply(text))
-                        Exit For
-                    End If
-                Next
-            End Sub
-        tmr.Start()
-        Return tmr
-    End Function
-
     ''' <summary>Starts the main window as startAs and joins it to the stand-in as the user does; returns when the model is detected as name.</summary>
     Private Shared Function Connect(ctl As StandIn, startAs As String, name As String) As FrmMain
         Dim main = StartMain(startAs)
@@ -37,31 +19,9 @@ Public Class LinkTests
         Return Nothing
     End Function
 
-    ''' <summary>Leaves the controller as the user does (port "USB" closes the line), then disposes the window.</summary>
-    Private Shared Sub Leave(main As FrmMain)
-        main.ToolStripSplitButton1.SelectedIndex = 0
-        main.Dispose()
-    End Sub
-
     Private Shared Function Linked(main As FrmMain) As Boolean
         Return main.ToolStripStatusLabel2.Text = Info(info_Text.已连接)
     End Function
-
-    Private Shared Function Node(nodes As TreeNodeCollection, tag As Integer) As TreeNode
-        For Each n As TreeNode In nodes
-            If n.Tag IsNot Nothing AndAlso CInt(n.Tag) = tag Then Return n
-            Dim found = Node(n.Nodes, tag)
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
-
-    ''' <summary>Reads the configuration with the toolbar button, confirmed; returns when it is done.</summary>
-    Private Shared Sub ReadConfiguration(main As FrmMain, seen As List(Of String))
-        seen.Clear()
-        main.ToolStripButton9.PerformClick()
-        Assert.That(WaitFor(Function() seen.Contains(Info(info_Text.读取配置完成)), 60), String.Join(" | ", seen))
-    End Sub
 
     ''' <summary>Presses Ctrl+J, Ctrl+Z in the main window: the hidden calibration pages show.</summary>
     Private Shared Sub ShowCalibration(main As FrmMain)

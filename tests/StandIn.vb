@@ -1,9 +1,12 @@
 Imports System.IO
+Imports System.Reflection
 
 ''' <summary>
 ''' Starts the controller stand-in (stubs/Controller) for a test, behind a pseudo-terminal pair made
 ''' by socat: the program's end is linked as a free /dev/ttyUSBn, so the program's port list shows
-''' it. The program opens it through the ptyserial preload (LD_PRELOAD, see stubs/ptyserial).
+''' it; the program opens it through the ptyserial preload (LD_PRELOAD, see stubs/ptyserial). For
+''' the USB link the program's end is a free /dev/hidrawN instead, which the program reads and
+''' writes as its HID device.
 ''' Dispose stops both processes and removes the links.
 ''' </summary>
 Public Class StandIn
@@ -17,15 +20,15 @@ Public Class StandIn
     Private ReadOnly Socat As Process
     Private Controller As Process
 
-    Public Sub New(model As String)
+    Public Sub New(model As String, Optional usb As Boolean = False)
         If Not CStr(Environment.GetEnvironmentVariable("LD_PRELOAD") & "").Contains("ptyserial") Then Assert.Fail("the program opens the stand-in's line only with LD_PRELOAD naming stubs/ptyserial/libptyserial.so")
         Me.Model = model
-        Dim n = 40
-        Do While File.Exists("/dev/ttyUSB" & n)
+        Dim n = 40, name = If(usb, "hidraw", "ttyUSB")
+        Do While File.Exists("/dev/" & name & n)
             n += 1
         Loop
-        Port = "/dev/ttyUSB" & n
-        ControllerEnd = Path.Combine(Path.GetTempPath(), "controller-ttyUSB" & n)
+        Port = "/dev/" & name & n
+        ControllerEnd = Path.Combine(Path.GetTempPath(), "controller-" & name & n)
         Socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & Port & " pty,raw,echo=0,link=" & ControllerEnd) With {.UseShellExecute = False})
         Try
             Assert.That(WaitFor(Function() File.Exists(Port) And File.Exists(ControllerEnd), 5), "socat made no pseudo-terminals")
@@ -79,3 +82,49 @@ Public Class StandIn
         File.Delete(ControllerEnd)
     End Sub
 End Class
+
+''' <summary>
+''' What the link tests do in the program's window around the stand-in.
+''' </summary>
+Public Module LinkUi
+
+    ''' <summary>Answers each message box the program shows (OK unless reply says otherwise) and notes its text in seen.</summary>
+    Public Function Boxes(seen As List(Of String), Optional reply As Func(Of String, DialogResult) = Nothing) As Timer
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms
+                    If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None Then
+                        Dim text = CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                        seen.Add(text)
+                        f.DialogResult = If(reply Is Nothing, DialogResult.OK, reply(text))
+                        Exit For
+                    End If
+                Next
+            End Sub
+        tmr.Start()
+        Return tmr
+    End Function
+
+    ''' <summary>Leaves the controller as the user does (port "USB" closes the line), then disposes the window.</summary>
+    Public Sub Leave(main As FrmMain)
+        main.ToolStripSplitButton1.SelectedIndex = 0
+        main.Dispose()
+    End Sub
+
+    Public Function Node(nodes As TreeNodeCollection, tag As Integer) As TreeNode
+        For Each n As TreeNode In nodes
+            If n.Tag IsNot Nothing AndAlso CInt(n.Tag) = tag Then Return n
+            Dim found = Node(n.Nodes, tag)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Reads the configuration with the toolbar button, confirmed; returns when it is done.</summary>
+    Public Sub ReadConfiguration(main As FrmMain, seen As List(Of String))
+        seen.Clear()
+        main.ToolStripButton9.PerformClick()
+        Assert.That(WaitFor(Function() seen.Contains(Info(info_Text.读取配置完成)), 60), String.Join(" | ", seen))
+    End Sub
+End Module

@@ -2,9 +2,12 @@
 ' RPU560B 570), which can't be had here. It plays one controller on a serial line that is a
 ' pseudo-terminal: a register table and a coil table in memory, loaded from Controller.txt, and
 ' Modbus RTU answers to FC3/FC4 reads, FC6 register writes and FC5 coil writes, on its own
-' address (register &H1200) and on address 0. It opens its end of the line as a serial port, so Mono
-' needs the ptyserial preload (stubs/ptyserial) there too; frames sent while it was not running
-' are dropped, as on a serial line.
+' address (register &H1200) and on address 0; when the name of its end holds "hidraw" (the program's
+' USB link, whose address byte is a rolling counter) on every address, with FC9 / FC10 PLC program
+' writes besides. Frames encrypted with the program's NativeMethods (the "加密" link) are answered
+' encrypted; while register &H1284 (通信加密使能) is set, only those are. It opens its end of the
+' line as a serial port, so Mono needs the ptyserial preload (stubs/ptyserial) there too; frames
+' sent while it was not running are dropped, as on a serial line.
 '
 '   LD_PRELOAD=libptyserial.so mono Controller.exe <model code> <pseudo-terminal of the stand-in's end>
 '
@@ -20,6 +23,7 @@ Module Controller
 
     Sub Main(ByVal args As String())
         Load(args(0))
+        Dim usb = args(1).Contains("hidraw")
         Dim line = New Threading.Thread(AddressOf ReadInput) With {.IsBackground = True}
         line.Start()
         Using port As New IO.Ports.SerialPort(args(1))
@@ -32,14 +36,22 @@ Module Controller
                 Dim n = port.Read(got, 0, got.Length)
                 buf.AddRange(got.Take(n))
                 Do While buf.Count >= 8
-                    Dim f = buf.GetRange(0, 8).ToArray()
-                    If Crc(f, 6) <> f(6) + f(7) * 256 Then
+                    Dim f = buf.ToArray(), m = Size(f), taken = 0
+                    If Not Whole(f, m) And f.Length >= 16 Then              ' not a plain frame: an encrypted one, in whole 16-byte blocks?
+                        taken = ((Size(NativeMethods.decode(f, 16)) + 15) \ 16) * 16
+                        Dim d = NativeMethods.decode(f, taken)
+                        If taken <= f.Length AndAlso Whole(d, Size(d)) Then f = d : m = Size(d) Else taken = 0
+                    End If
+                    If taken = 0 And m > f.Length Then Exit Do              ' the rest of the frame is still to come
+                    If taken = 0 And Not Whole(f, m) Then
                         buf.RemoveAt(0)
                         Continue Do
                     End If
-                    buf.RemoveRange(0, 8)
-                    If f(0) = 0 Or f(0) = Regs(&H1200) Then
+                    buf.RemoveRange(0, If(taken > 0, taken, m))
+                    If taken = 0 And Regs(&H1284) <> 0 Then Continue Do     ' 通信加密使能 (register &H1284) set: plain frames go unanswered
+                    If usb Or f(0) = 0 Or f(0) = Regs(&H1200) Then
                         Dim reply = Answer(f)
+                        If reply IsNot Nothing And taken > 0 Then reply = NativeMethods.encode(reply)
                         If reply IsNot Nothing Then port.Write(reply, 0, reply.Length)
                     End If
                 Loop
@@ -70,6 +82,15 @@ Module Controller
                     Regs(start) = value
                     Console.WriteLine("FC6 {0:X4} {1}", start, value)
                     reply.AddRange(f.Take(6))
+                Case 9
+                    reply.AddRange(f.Take(8))
+                Case 10
+                    ' FC10 writes bytes of the PLC program image at flash &H0800C000, which FC3 reads from register 40000
+                    For i = 0 To f(6) - 1
+                        Dim at = f(4) * 256 + f(5) - &HC000 + i, r = &H9C40 + at \ 2
+                        Regs(r) = If(at Mod 2 = 0, (Regs(r) And 255) Or (CInt(f(7 + i)) << 8), (Regs(r) And &HFF00) Or f(7 + i))
+                    Next
+                    reply.AddRange(f.Take(7 + f(6)))
                 Case Else
                     Return Nothing
             End Select
@@ -77,6 +98,16 @@ Module Controller
         Dim c = Crc(reply.ToArray(), reply.Count)
         reply.Add(c And 255) : reply.Add(c >> 8)
         Return reply.ToArray()
+    End Function
+
+    ''' <summary>The length of the plain frame that starts f: FC9 and FC10 frames carry more than 8 bytes.</summary>
+    Function Size(ByVal f As Byte()) As Integer
+        Return If(f(1) = 9, 10, If(f(1) = 10, 9 + f(6), 8))
+    End Function
+
+    ''' <summary>Whether f starts with a whole frame of n bytes whose CRC holds.</summary>
+    Function Whole(ByVal f As Byte(), ByVal n As Integer) As Boolean
+        Return n <= f.Length AndAlso Crc(f, n - 2) = f(n - 2) + f(n - 1) * 256
     End Function
 
     ''' <summary>Modbus CRC-16 (start &HFFFF, reflected polynomial &HA001) of the first n bytes.</summary>
