@@ -448,6 +448,9 @@ Partial Public Class FrmMain
         fr.AutoScroll = True
         ' No AutoSize: it would shrink the maximized page to its content (Mono).
         fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        ' The new page reads its values on Load, so a read or store request left by the last page
+        ' (one that has no EnabledChanged, such as a monitoring page) is void.
+        ReadWriteFlag = 0
         ' MdiParent must be set before Show so the page opens inside this window. ControlBox off
         ' together with Maximized makes it fill the client area.
         fr.MdiParent = Me

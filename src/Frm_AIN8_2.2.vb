@@ -358,7 +358,7 @@ Partial Public Class Frm_AIN8_2
         T9Scroll = False
     End Sub
 
-    Public Function Unit_Signed(ByVal i As Int32, ByVal Val As Int32) As String
+    Public Shared Function Unit_Signed(ByVal i As Int32, ByVal Val As Int32) As String
 
         Select Case i
             Case 0, 2

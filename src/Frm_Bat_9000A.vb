@@ -136,10 +136,10 @@ Public Class Frm_Bat_9000A
               
             End If
         Catch ex As Exception
-            ' For these two InitValue(0) names, a read failure loads defaults into the standby
-            ' block and reads again. The rated value 240 is 24.0 V in tenths, and the rest are
-            ' percent of it.
-            If Define.InitValue(0) = "EVRILINA" Or Define.InitValue(0) = "EVRILINS" Then
+            ' For these two InitValue(0) names, a read failure on the standby page loads defaults
+            ' into the standby block and reads again. The rated value 240 is 24.0 V in tenths, and
+            ' the rest are percent of it. The main page reads no standby word, so it reports the error.
+            If (Define.InitValue(0) = "EVRILINA" Or Define.InitValue(0) = "EVRILINS") And Define.Bat_Frm_Num <> 1 Then
                 '读取数据错误，配置默认值
                 Define.IndataConfig(2481) = 240
                 Define.IndataConfig(2482) = 125
@@ -150,8 +150,7 @@ Public Class Frm_Bat_9000A
 
                 Define.IndataConfig(2485) = 80
                 Define.IndataConfig(2486) = 80
-                ' This retry only succeeds if the failure came from the standby entries that were
-                ' just filled.
+                ' The standby page reads only the entries just filled, so the retry succeeds.
                 ReadValue()
             Else
                 MsgBox(Me.Text & "   " & Common.Info(ParaSet.info_Text.读取配置数据错误))

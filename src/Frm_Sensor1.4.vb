@@ -79,6 +79,38 @@ Partial Public Class Frm_Sensor1
     End Sub
 
     ''' <summary>
+    ''' The return-value sliders (TrackBar15 high warning, TrackBar2 low warning) show their value in
+    ''' their number box and label, as Frm_AIN8_2's slider handler does: tenths of an ampere for an
+    ''' AIN8 current range (221-229, type 4), volts for its voltage range, r/min for the EVRILINS
+    ''' speed ranges, else the unit of Curve_Type. T9Scroll keeps the box from writing back.
+    ''' </summary>
+    Private Sub TrackBarNum_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar15.ValueChanged, TrackBar2.ValueChanged
+        Dim TrBar As TrackBar = sender
+        Dim Num As NumericUpDown = If(TrBar Is TrackBar15, NumericUpDown6, NumericUpDown9)
+        Dim Lbl As Label = If(TrBar Is TrackBar15, Label4, Label5)
+        Dim Ain8 As Boolean = Sensor_Frm_Num > 220 And Sensor_Frm_Num < 230
+        Dim Speed As Boolean = ComboBox1.SelectedIndex = 4 And ((Sensor_Frm_Num > 238 And Sensor_Frm_Num < 241) Or (Sensor_Frm_Num > 4 And Sensor_Frm_Num < 9 And InitValue(0) = "EVRILINS"))
+        T9Scroll = True
+        If Ain8 And ComboBox1.SelectedIndex = 4 Then
+            Lbl.Text = Format(TrBar.Value * 0.1, "0.0") & "A"
+            Num.Value = CDec(TrBar.Value * 0.1)
+        Else
+            Lbl.Text = If(Ain8 And ComboBox1.SelectedIndex = 3, TrBar.Value & "V", If(Speed, TrBar.Value & "r/min", Frm_AIN8_2.Unit_Signed(Curve_Type, TrBar.Value)))
+            Num.Value = TrBar.Value
+        End If
+        T9Scroll = False
+    End Sub
+
+    Private Sub MultiNumericUpDown_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown6.ValueChanged, NumericUpDown9.ValueChanged
+        If T9Scroll Then Return
+        Dim Num As NumericUpDown = sender
+        Dim TrBar As TrackBar = If(Num Is NumericUpDown6, TrackBar15, TrackBar2)
+        TrBar.Value = CInt(Num.Value * If(Sensor_Frm_Num > 220 And Sensor_Frm_Num < 230 And ComboBox1.SelectedIndex = 4, 10, 1))
+    End Sub
+
+    Private T9Scroll As Boolean
+
+    ''' <summary>
     ''' Opens the curve editor on this page's curve list; its OK writes the points into this
     ''' page's block and selects the user curve in ComboBox2.
     ''' </summary>

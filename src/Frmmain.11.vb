@@ -349,6 +349,8 @@ Partial Public Class FrmMain
                     InitValue(0) = Text
                     Me.Text = Text
             End Select
+            ' The open page stores now, not when the tree is rebuilt over the new defaults.
+            fr.Close()
             Initial_Value.InitConfig_Init()
 
             InitConfig.CopyTo(IndataConfig, 0)

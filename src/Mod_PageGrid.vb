@@ -41,11 +41,15 @@ Module Mod_PageGrid
     End Sub
 
     ''' <summary>
-    ''' 画面 → IndataConfig。
+    ''' 画面 → IndataConfig。框中键入的数字先取入 Value（Mono 下键入的文字确认前 Value 仍是旧值）。
     ''' </summary>
     Public Sub WriteConfigGrid(ByVal Box As Control)
         For Each c As Control In Box.Controls
-            If TypeOf c Is NumericUpDown Then IndataConfig(CInt(c.Tag)) = CType(c, NumericUpDown).Value
+            If TypeOf c Is NumericUpDown Then
+                Dim Num As NumericUpDown = c
+                If IsNumeric(Num.Text) Then Num.Value = Math.Min(Math.Max(CDec(Num.Text), Num.Minimum), Num.Maximum)
+                IndataConfig(CInt(Num.Tag)) = Num.Value
+            End If
         Next
     End Sub
 

@@ -143,6 +143,93 @@ Public Class PageTests
         End Try
     End Sub
 
+    ''' <summary>The grid page's boxes, in word order.</summary>
+    Private Shared Function Grid(main As FrmMain) As List(Of NumericUpDown)
+        Return main.fr.Controls.Find("Panel1", True)(0).Controls.OfType(Of NumericUpDown)().ToList()
+    End Function
+
+    <Test>
+    Public Sub AGridPageStoresANumberTypedIntoItsBox()
+        Dim main = StartMain("EVRILIN")
+        Try
+            Open(main, &H105000)                                               ' relay outputs, words 591 on
+            Dim edit = Grid(main)(1).Controls.OfType(Of TextBox)().Single()     ' word 592, typed as the user does
+            edit.Text = "9"
+            Open(main, &H100000)
+            Assert.That(IndataConfig(592), [Is].EqualTo(9))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub TheInputsPageStoresTheNamesWhenLeft()
+        Dim main = StartMain("EVRILIN")
+        Try
+            Open(main, &H104000)
+            DirectCast(main.fr, Frm_Input).ComboBox1.Text = "Pump"             ' input 1's name
+            Open(main, &H100000)
+            Assert.That(Config_string_define(0), [Is].EqualTo("Pump"))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub NewLoadsTheDefaultsIntoTheOpenPageAndLeavesNoRequestForTheNextPage()
+        Dim main = StartMain("EVRILINA")
+        Dim answering = Boxes(New List(Of String))
+        Try
+            Open(main, &H100000)
+            Grid(main)(0).Value = 37
+            main.EVRILINAMenuItem1.PerformClick()                              ' 新建 › EVRILINA, answered OK
+            Assert.That(IndataConfig(0), [Is].EqualTo(InitConfig(0)).And.Not.EqualTo(37))
+            Open(main, &H110000)                                               ' a monitoring page
+            main.EVRILINMenuItem1.PerformClick()
+            Open(main, &H100000)
+            Grid(main)(0).Value = 33
+            main.fr.Enabled = False : main.fr.Enabled = True                   ' as a modal dialog does under Mono
+            Assert.That(Grid(main)(0).Value, [Is].EqualTo(33))
+        Finally
+            answering.Stop()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub TheSensorPageShowsTheReturnValuesAndStoresAnEditedOne()
+        Dim main = StartMain("EVRILIN")
+        Try
+            IndataConfig(133) = 2                                              ' sensor 1: temperature
+            IndataConfig(133 + 13) = 88                                        ' high warning's return value
+            Open(main, &H103000)
+            Dim page = DirectCast(main.fr, Frm_Sensor1)
+            Assert.That(page.NumericUpDown6.Value, [Is].EqualTo(88))
+            Assert.That(page.Label4.Text, [Does].StartWith("88°C"))
+            page.NumericUpDown9.Value = 40                                     ' low warning's return value
+            Open(main, &H100000)
+            Assert.That(IndataConfig(133 + 17), [Is].EqualTo(40))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub APowerPageWithABadMainSupplyWordReportsTheError()
+        Dim main = StartMain("EVRILINA")
+        Dim seen As New List(Of String)
+        Dim answering = Boxes(seen)
+        Try
+            IndataConfig(40) = 999                                             ' over-voltage threshold, percent
+            Open(main, &H101101)
+            Assert.That(WaitFor(Function() seen.Count > 0, 3))
+            Assert.That(seen(0), [Does].EndWith(Info(ParaSet.info_Text.读取配置数据错误)))
+        Finally
+            answering.Stop()
+            main.Dispose()
+        End Try
+    End Sub
+
     <Test>
     Public Sub EvrilinsEnginePageReadsEachOptionBitOfWord72()
         Dim main = StartMain("EVRILINS")
