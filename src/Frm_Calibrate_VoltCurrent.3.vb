@@ -9,6 +9,13 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     End Sub
 
     ''' <summary>
+    ''' The page opens at its top; showing it scrolls to its focused button at the bottom (Mono).
+    ''' </summary>
+    Private Sub Frm_Calibrate_VoltCurrent_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
+        AutoScrollPosition = New Point(0, 0)
+    End Sub
+
+    ''' <summary>
     ''' Slot k goes with calibration register 6400 + k, polled into JZSJData(k) (&amp;H121000). Its
     ''' live reading is RealTimeData(k + 2): sensors 1-8 (6..13) for Buttons 1-8 and the three
     ''' voltages (14..16, x0.1 V) for Buttons 9-11. Slots 15-20 are the high-voltage bands

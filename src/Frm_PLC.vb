@@ -33,19 +33,17 @@ Public Class Frm_PLC
     End Sub
 
     ''' <summary>
-    ''' 每行逻辑 16 字节，以十六进制显示。
+    ''' 每行逻辑 16 字节，经 RestoreNode 译成条件节点的名称与比较值后显示。
     ''' </summary>
     Private Sub ShowLogic()
-        Dim i, j As Integer
-        Dim s As String
+        Dim i As Integer
         ListBox2.BeginUpdate()
         ListBox2.Items.Clear()
         For i = 0 To PLC_Count - 1
-            s = Format(i + 1, "000") & ":"
-            For j = 0 To 15
-                s = s & " " & PLC_Logic_Data(i, j).ToString("X2")
-            Next j
-            ListBox2.Items.Add(s)
+            Using Node As New PLC_Condition_Node
+                RestoreNode(Node, i, PLC_Logic_Data)
+                ListBox2.Items.Add(Trim(Format(i + 1, "000") & ": " & Node.LblTop.Text & " " & Node.LblBottom.Text))
+            End Using
         Next i
         ListBox2.EndUpdate()
     End Sub

@@ -197,7 +197,7 @@ Module Mod_PLCReadWrite
     '*	形    参: 
     '*	返 回 值: 
     '*****************************************************************************
-    Private Sub RestoreNode(ByRef tempNode As PLC_Condition_Node, ByVal i As Integer, ByVal tempPLCData(,) As Byte)
+    Public Sub RestoreNode(ByRef tempNode As PLC_Condition_Node, ByVal i As Integer, ByVal tempPLCData(,) As Byte)
 
         Dim UnitStr As String
         Dim tempDataY1 As UInt16

@@ -231,6 +231,27 @@ Public Class PageTests
     End Sub
 
     <Test>
+    Public Sub EngineSettingPagesShowTheNamedWordsOfTheEngineBlockInTheCurrentLanguage()
+        Dim ui = Threading.Thread.CurrentThread.CurrentUICulture
+        Dim fmt = Threading.Thread.CurrentThread.CurrentCulture
+        Dim main = StartMain("EVRILINA")
+        Try
+            IndataConfig(28) = 85                                              ' engine block (16) offset 12
+            Open(main, &H101200)                                               ' 转速设置
+            Dim names = Function() main.fr.Controls.Find("Panel1", True)(0).Controls.OfType(Of Label)().Select(Function(l) l.Text).ToList()
+            Assert.That(names()(0), [Is].EqualTo("欠速停机阈值百分比(%)"))
+            Assert.That(Grid(main)(0).Value, [Is].EqualTo(85))
+            main.英文ToolStripMenuItem.PerformClick()
+            Open(main, &H101300)                                               ' governor page, offsets 30-32 and 34-36
+            Assert.That(names(), [Has].Count.EqualTo(6).And.Contains("Speed control mode"))
+        Finally
+            main.Dispose()
+            Threading.Thread.CurrentThread.CurrentUICulture = ui               ' the switch sets the thread's cultures
+            Threading.Thread.CurrentThread.CurrentCulture = fmt
+        End Try
+    End Sub
+
+    <Test>
     Public Sub EvrilinsEnginePageReadsEachOptionBitOfWord72()
         Dim main = StartMain("EVRILINS")
         Try

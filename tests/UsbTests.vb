@@ -76,7 +76,7 @@ Public Class UsbTests
                 Assert.That(WaitFor(Function() seen.Contains(Info(info_Text.读取配置完成)) And WorkNum = 2, 60), String.Join(" | ", seen))
                 Assert.That(PLC_Count, [Is].EqualTo(1))
                 Assert.That(PLC_Function_Data(0), [Is].EqualTo(3))
-                Assert.That(page.ListBox2.Items(0), [Is].EqualTo("001: 01 02 03 04 05 06 07 08 09 0A 0B 0C 0D 0E 0F 10"))
+                Assert.That(page.ListBox2.Items(0), [Is].EqualTo("001: " & Str_Instrument_C(0) & " >1500r/min"))   ' the row through RestoreNode
                 main.TreeView1.SelectedNode = Node(main.TreeView1.Nodes, &H108000)   ' the read shows the configuration's first page
                 page = CType(main.fr, Frm_PLC)
                 page.Button3.PerformClick()                                     ' function 1 becomes 5
