@@ -2498,6 +2498,7 @@ Module EVRILINMainF
                 FrmInPW = New InPW()
 
                 result = FrmInPW.ShowDialog()
+                rwCode = True                           '之后的操作再次校验密码
                 If result = DialogResult.OK Then
                     Select Case OperatePower
                         Case 4

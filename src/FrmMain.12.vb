@@ -35,8 +35,8 @@ Partial Public Class FrmMain
             Else
                 Print(FileNum, "Controller Type=" & InitValue(0) & vbNewLine)
             End If
-            ' There are three register layouts. EVRILIN and EVRILINE share the first, EVRILINA has
-            ' the second, and every other model name, EVRILINS included, goes to the last branch.
+            ' There are three register layouts. EVRILIN and EVRILINE share the first, EVRILINA and
+            ' EVRILINS the second, and every other model name goes to the last branch.
             If (InitValue(0) = "EVRILIN" Or InitValue(0) = "EVRILINE") Then
                 i = 0
                 ' This covers addresses 0 to 5705. The mapping below decides which of them are
@@ -595,7 +595,7 @@ Partial Public Class FrmMain
 nextaddr:
                     i = i + 1
                 End While
-            ElseIf InitValue(0) = "EVRILINA" Then   'EVRILINA，相对于EVRILIN，增加了占位符，预留ModBus / CAN第二路
+            ElseIf InitValue(0) = "EVRILINA" Or InitValue(0) = "EVRILINS" Then   'EVRILINA，相对于EVRILIN，增加了占位符，预留ModBus / CAN第二路
                 i = 0
                 ' This runs to 5715, ten addresses further than the EVRILIN loop.
                 While i <= 5715

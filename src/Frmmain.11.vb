@@ -210,6 +210,7 @@ Partial Public Class FrmMain
             Dim f5 As New InPW
             Dim result As DialogResult
             result = f5.ShowDialog()
+            rwCode = True                               '之后的操作再次校验密码
         Else
             ComCmd.ReadPassword = True
             WorkNum = 9

@@ -178,6 +178,24 @@ Public Class FileTests
         End Try
     End Sub
 
+    <Test>
+    Public Sub AnEvrilinsListingHoldsItsTimerAndEngineValues()
+        Dim listingPath = IO.Path.Combine(Application.StartupPath, "PrintConfigTemp.hgm")
+        Dim main = StartMain("EVRILINS")
+        Dim answering = Reply(DialogResult.OK)
+        Try
+            IndataConfig(20) = 1500                                            ' rated speed, engine block
+            main.打印PToolStripMenuItem.PerformClick()
+            Dim listing = IO.File.ReadAllLines(listingPath)
+            Assert.That(listing, Has.Member(GetName(0) & "=" & IndataConfig(0)))
+            Assert.That(listing, Has.Member(GetName(20) & "=1500"))
+        Finally
+            answering.Stop()
+            main.Dispose()
+            IO.File.Delete(listingPath)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' The last value and the last label line of a model's file before its PLC section: a line
     ''' read into the wrong place before them moves them. v gets the value's index, l the label's.

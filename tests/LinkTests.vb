@@ -245,8 +245,14 @@ Public Class LinkTests
                     main.操作权限ToolStripMenuItem.PerformClick()
                     Assert.That(WaitFor(Function() OperatePower = 4 And ModPassword = "24680" And main.ToolStripStatusLabel3.Text.Contains("工程师"), 10))
                 End Using
+                tries = 0
+                typed = "24680"
+                InputPassword = ""                                              ' the entered password no longer fits
+                SyncLock ctl.Writes : ctl.Writes.Clear() : End SyncLock
+                state.Button17.PerformClick()                                   ' asks again
+                Assert.That(Took(ctl, "FC5 0001 FF00"), String.Join(" | ", seen))
+                Assert.That(tries, [Is].EqualTo(1))
             Finally
-                rwCode = True                                                   ' as at start: the next test asks again
                 Leave(main)
             End Try
         End Using
