@@ -33,6 +33,24 @@ Module Mod_PageGrid
     End Sub
 
     ''' <summary>
+    ''' 页的 Load 建好网格后调用：从 IndataConfig 读到画面，并接上页的读写约定。EnabledChanged 时
+    ''' ReadWriteFlag 1 = 读，2 = 写，之后清零，以免下次 Enabled 变化重复读写；关闭时写回（FormClosing：
+    ''' Mono 下到 FormClosed 时网格已不在）。
+    ''' </summary>
+    Public Sub ConnectConfigGrid(ByVal Page As Form, ByVal Box As Control)
+        ReadConfigGrid(Box)
+        AddHandler Page.EnabledChanged, Sub()
+                                            If ReadWriteFlag = 1 Then
+                                                ReadConfigGrid(Box)
+                                            ElseIf ReadWriteFlag = 2 Then
+                                                WriteConfigGrid(Box)
+                                            End If
+                                            ReadWriteFlag = 0
+                                        End Sub
+        AddHandler Page.FormClosing, Sub() WriteConfigGrid(Box)
+    End Sub
+
+    ''' <summary>
     ''' IndataConfig → 画面。
     ''' </summary>
     Public Sub ReadConfigGrid(ByVal Box As Control)

@@ -169,7 +169,7 @@ Public Class LinkTests
                 main.TreeView1.SelectedNode = Node(main.TreeView1.Nodes, &H112000)
                 Dim din = CType(main.fr, Frm_DIN16_Data)
                 Assert.That(WaitFor(Function() din.GroupBox17.Visible And RealTimeData(208) = 5, 5))   ' inputs 1 and 3 closed
-                ctl.SetRegister(&H500, 2)                                       ' (the page's closed and open images are the same picture so far)
+                ctl.SetRegister(&H500, 2)
                 Assert.That(WaitFor(Function() RealTimeData(208) = 2, 5))
                 Assert.That(seen, [Is].Empty)
             Finally
