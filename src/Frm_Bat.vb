@@ -48,9 +48,10 @@ Public Class Frm_Bat
 
         Catch ex As Exception
             ' This runs when a stored value is outside its slider range or the table cannot be
-            ' read. For these two models, defaults are written only into slots 2481–2487 and the
-            ' read runs again.
-            If InitValue(0) = "EVRILINA" Or InitValue(0) = "EVRILINS" Then
+            ' read. For these two models, a failure on the standby page writes defaults into slots
+            ' 2481–2487, the only ones it reads, and the read runs again; the main page (form
+            ' number 1) reads none of them, so it reports the error.
+            If (InitValue(0) = "EVRILINA" Or InitValue(0) = "EVRILINS") And Bat_Frm_Num <> 1 Then
                 IndataConfig(2481) = 240
                 IndataConfig(2482) = 125
                 IndataConfig(2484) = 80

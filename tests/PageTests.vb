@@ -216,18 +216,20 @@ Public Class PageTests
 
     <Test>
     Public Sub APowerPageWithABadMainSupplyWordReportsTheError()
-        Dim main = StartMain("EVRILINA")
-        Dim seen As New List(Of String)
-        Dim answering = Boxes(seen)
-        Try
-            IndataConfig(40) = 999                                             ' over-voltage threshold, percent
-            Open(main, &H101101)
-            Assert.That(WaitFor(Function() seen.Count > 0, 3))
-            Assert.That(seen(0), [Does].EndWith(Info(ParaSet.info_Text.读取配置数据错误)))
-        Finally
-            answering.Stop()
-            main.Dispose()
-        End Try
+        For Each page In {("EVRILINA", &H101101), ("EVRILINS", &H101100)}    ' Frm_Bat_9000A, Frm_Bat
+            Dim main = StartMain(page.Item1)
+            Dim seen As New List(Of String)
+            Dim answering = Boxes(seen)
+            Try
+                IndataConfig(40) = 999                                         ' over-voltage threshold, percent
+                Open(main, page.Item2)
+                Assert.That(WaitFor(Function() seen.Count > 0, 3), page.Item1)
+                Assert.That(seen(0), [Does].EndWith(Info(ParaSet.info_Text.读取配置数据错误)))
+            Finally
+                answering.Stop()
+                main.Dispose()
+            End Try
+        Next
     End Sub
 
     <Test>
