@@ -12,7 +12,7 @@ Module Mod_PageGrid
     ''' </summary>
     Public Sub AddConfigGrid(ByVal Box As Control, ByVal First As Integer, ByVal Last As Integer)
         Dim n As Integer = Box.Controls.Count \ 2
-        Initial_Value.Fun_Name_init()                                       '名称表按当前型号与语言建立
+        If n = 0 Then Initial_Value.Fun_Name_init()                         '页的第一段：名称表按当前型号与语言建立
         Box.SuspendLayout()
         For i As Integer = First To Last
             Dim Lbl As New Label
