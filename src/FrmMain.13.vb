@@ -201,7 +201,7 @@ Partial Public Class FrmMain
             ' 3539 lines at 120 per page gives 30 pages. The total only feeds the page heading and
             ' never stops printing.
             Numline = -Int(Val(-3539) / PrintPageCount)
-        ElseIf InitValue(0) = "EVRILINA" Then
+        ElseIf InitValue(0) = "EVRILINA" Or InitValue(0) = "EVRILINS" Then
             Numline = -Int(Val(-3639) / PrintPageCount)
         Else
             Numline = -Int(Val(-40) / PrintPageCount)
