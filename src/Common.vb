@@ -1039,6 +1039,7 @@ EndSub:
         Dim FinalAddr As UInt16 = 0
         Dim SensorData As UInt16 = 0
         Dim nowByteNum As String
+        Dim RevByteNum As UInt16
         Dim MaxData As UInt16
         Dim WriteChinese As Boolean
         Dim NoWriteFile As Boolean
@@ -1152,19 +1153,19 @@ EndSub:
             End If
 
             If FunNum = 10 Then
-                ByteNum = 7 + RWAddr + 1
+                RevByteNum = 7 + RWAddr + 1
             Else
-                ByteNum = 9
+                RevByteNum = 9
             End If
-            nowByteNum = ByteNum
+            nowByteNum = RevByteNum
             If isEncrypted = True Then
-                If ByteNum Mod 16 = 0 Then
-                    ByteNum = (ByteNum \ 16) * 16
+                If RevByteNum Mod 16 = 0 Then
+                    RevByteNum = (RevByteNum \ 16) * 16
                 Else
-                    ByteNum = (ByteNum \ 16 + 1) * 16
+                    RevByteNum = (RevByteNum \ 16 + 1) * 16
                 End If
             End If
-            ReDim ComData(ByteNum)
+            ReDim ComData(RevByteNum)
 
             Tmr_Rxd_Flag = False
             Tmr_Rxd.Interval = 1000
@@ -1181,7 +1182,7 @@ EndSub:
             Loop
             Tmr_Rxd.Enabled = False
 
-            If NowWriteZK = True Then
+            If NowWriteZK = True AndAlso DataLeng2 \ MaxData > 0 Then
                 FrmMain.ToolStripProgressBar1.Value = 30 + (DataLeng2 \ MaxData - DataLeng \
                                                           MaxData) * 70 / (DataLeng2 \ MaxData)
             End If
@@ -2220,11 +2221,13 @@ EndSub2:
         Else
             Get_RPU560_Input_String = Config_string_define_US(Data_Num)
         End If
-        If InitValue(1) = 0 Then
-            Get_RPU560_Input_String = "RPU560输入口" & (Data_Num - 168 + 1)
+        If Len(Get_RPU560_Input_String) = 0 Then
+            If InitValue(1) = 0 Then
+                Get_RPU560_Input_String = "RPU560输入口" & (Data_Num - 168 + 1)
 
-        Else
-            Get_RPU560_Input_String = "RPU560 Input" & (Data_Num - 168 + 1)
+            Else
+                Get_RPU560_Input_String = "RPU560 Input" & (Data_Num - 168 + 1)
+            End If
         End If
 
     End Function
@@ -2417,6 +2420,8 @@ EndSub2:
         Catch ex As Exception
             Com.DropDownWidth = intWidth
 
+        Finally
+            g.Dispose()
         End Try
     End Sub
 
