@@ -1236,7 +1236,7 @@ Module EVRILINMainF
                 ' still 30 + 771120 \ 10936 = 100.
                 FrmMain.ToolStripProgressBar1.Value = 30 + i * 70 \ 10936
             Next i
-            FrmMain.ToolStripProgressBar1.Value = 100
+            If i > 11016 Then FrmMain.ToolStripProgressBar1.Value = 100
 
         ElseIf InitValue(0) = "RPU560A" Or InitValue(0) = "RPU560" Then
 
@@ -1829,11 +1829,11 @@ Module EVRILINMainF
                         End If
                     Case 1159168
                         If ControlType = 9030 Then
-                            If ReadWriteData(ModAddr, 3, 30720, 83, 0) = False Then
+                            If ReadWriteData(ModAddr, 3, 30729, 83, 0) = False Then
                                 WorkNum = 0
                             Else
                                 For i = 0 To 82
-                                    RealTimeData(446 + i) = InData(i + 9)
+                                    RealTimeData(446 + i) = InData(i)
                                 Next i
 
                             End If
@@ -2498,6 +2498,7 @@ Module EVRILINMainF
                 FrmInPW = New InPW()
 
                 result = FrmInPW.ShowDialog()
+                FrmInPW.Dispose()
                 rwCode = True                           '之后的操作再次校验密码
                 If result = DialogResult.OK Then
                     Select Case OperatePower
@@ -2566,8 +2567,8 @@ Module EVRILINMainF
         '-----------------------------------------------------------------------
         '  历史记录清除后，从0开始，条数值为 0000,   或为 FFFF
         '----------------------------------------------------------------
-        If cn = 0 Then
-            ' A count of 0 leaves EventRecord empty and counts as success.
+        If cn = 0 Or cn = &HFFFF Then
+            ' A count of 0 or FFFF leaves EventRecord empty and counts as success.
             ReDim EventRecord(-1)
             ReadEventlog = True
             Exit Function

@@ -1,5 +1,5 @@
 ''' <summary>
-''' HMP300 数据显示页（&amp;H11B000）：轮询读寄存器 30720 起 83 字，从第 9 字起放进 RealTimeData(446..528)，
+''' HMP300 数据显示页（&amp;H11B000）：轮询读寄存器 30729 起 83 字，放进 RealTimeData(446..528)，
 ''' 所以 RealTimeData(446) 是寄存器 30729。
 ''' </summary>
 Public Class Frm_HMP300_电量

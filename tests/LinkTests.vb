@@ -179,6 +179,23 @@ Public Class LinkTests
     End Sub
 
     <Test>
+    Public Sub Hmp300PageShowsTheMeasuredWords()
+        Using ctl As New StandIn("9030")
+            ctl.SetRegister(&H1219, 1)                                          ' word 118: HMP300 fitted
+            Dim main = Connect(ctl, "EVRILINE", "EVRILINA")
+            Try
+                main.TreeView1.SelectedNode = Node(main.TreeView1.Nodes, &H11B000)
+                Assert.That(TypeOf main.fr Is Frm_HMP300_电量)
+                ctl.SetRegister(&H7809, 1234)                                   ' the page's first word
+                ctl.SetRegister(&H785B, 4321)                                   ' its last
+                Assert.That(WaitFor(Function() RealTimeData(446) = 1234 And RealTimeData(528) = 4321, 5), RealTimeData(446) & " " & RealTimeData(528))
+            Finally
+                Leave(main)
+            End Try
+        End Using
+    End Sub
+
+    <Test>
     Public Sub EventLogIsReadNewestFirstAndCleared()
         Dim seen As New List(Of String)
         Using ctl As New StandIn("9000"), answering = Boxes(seen)
@@ -200,6 +217,11 @@ Public Class LinkTests
                 Assert.That(ctl.Writes, [Is].EqualTo({"FC6 6000 0", "FC6 6001 0"}))
                 seen.Clear()
                 page.Button1.PerformClick()                                     ' the controller holds no records now
+                Assert.That(WaitFor(Function() seen.Contains(Info(info_Text.读历史记录成功)), 10), String.Join(" | ", seen))
+                Assert.That(page.DataGridView1.Rows.Count, [Is].EqualTo(0))
+                seen.Clear()
+                ctl.SetRegister(&H6000, &HFFFF)                                 ' a cleared log may also count FFFF
+                page.Button1.PerformClick()
                 Assert.That(WaitFor(Function() seen.Contains(Info(info_Text.读历史记录成功)), 10), String.Join(" | ", seen))
                 Assert.That(page.DataGridView1.Rows.Count, [Is].EqualTo(0))
             Finally
