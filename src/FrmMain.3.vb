@@ -207,11 +207,15 @@ Partial Public Class FrmMain
         ElseIf (i = 123) And (FileVer = 1336) Then
             If (CUShort(IndataConfigTemp) > 1) Then
                 IndataConfig(i) = 0
+            Else
+                IndataConfig(i) = IndataConfigTemp
             End If
         ElseIf (i = 124) And (FileVer = 1336) Then     'obs heatpump definition changed
             ' A value of 0 or above 2 becomes 2.
             If (CUShort(IndataConfigTemp) > 2) Or (CUShort(IndataConfigTemp) = 0) Then
                 IndataConfig(i) = 2
+            Else
+                IndataConfig(i) = IndataConfigTemp
             End If
         ElseIf (i = 125) And (FileVer = 1336) Then      'super cooling added
             If (CUShort(IndataConfigTemp) > 1) Then
