@@ -1,6 +1,7 @@
 Public Class Frm_AIN16_M02_Speed
     Private Config_Addr As UInt32                                '配置地址
     Private Sensor_Addr1 As UInt32                               '传感器地址1
+    Private Value_Loaded As Boolean = False                      '画面值已读取
 
     ''' <summary>
     ''' ReadWriteFlag 1 means read and 2 means write. It is reset to 0 so that a later change of
@@ -16,11 +17,13 @@ Public Class Frm_AIN16_M02_Speed
     End Sub
 
     ''' <summary>
-    ''' Closing always writes the screen values back, so edits are kept even if no write was
-    ''' requested.
+    ''' Closing writes the screen values back once they have been read in full, so edits are kept
+    ''' even if no write was requested.
     ''' </summary>
     Private Sub AIN16_C_Speed_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        WriteValue()
+        If Value_Loaded Then
+            WriteValue()
+        End If
     End Sub
 
     Private Sub AIN16_C_Speed_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -79,6 +82,7 @@ Public Class Frm_AIN16_M02_Speed
 
             TextBox6.Text = strMsg_C.Replace(" ", "")
             TextBox5.Text = Trim(strMsg_E)
+            Value_Loaded = True
 
         Catch ex As Exception
             MsgBox(Me.Text & "   " & Common.Info(info_Text.读取配置数据错误))                                                      '读取配置数据错误
