@@ -646,6 +646,8 @@ gototo1:
                 DeleteOnePoint()
                 ' Every setpoint is capped at TrackBar9's current value, so TrackBar9 acts as full
                 ' scale for the channel.
+                TrackBar9.Maximum = 6000
+                NumericUpDown12.Maximum = 6000
                 TrackBar7.Maximum = TrackBar9.Value
                 TrackBar5.Maximum = TrackBar9.Value
                 TrackBar16.Maximum = TrackBar9.Value
@@ -658,8 +660,6 @@ gototo1:
                 NumericUpDown6.Maximum = TrackBar9.Value
                 NumericUpDown8.Maximum = TrackBar9.Value
                 NumericUpDown9.Maximum = TrackBar9.Value
-                TrackBar9.Maximum = 6000
-                NumericUpDown12.Maximum = 6000
                 Label21.Text = TrackBar7.Value & "°C(" & Format((32 + TrackBar7.Value * 1.8), "###") & "°F" & ")"
                 Label33.Text = TrackBar16.Value & "°C(" & Format((32 + TrackBar16.Value * 1.8), "###") & "°F" & ")"
                 Label4.Text = TrackBar15.Value & "°C(" & Format((32 + TrackBar15.Value * 1.8), "###") & "°F" & ")"
