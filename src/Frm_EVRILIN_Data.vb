@@ -65,9 +65,9 @@ Partial Public Class Frm_EVRILIN_Data
                 If ActionNum(ActionType(ii)) >= 50 Then ii = 1728
             End If
         Next ii
-        ' Only the first 20 names are compared with the previous scan. When any of them differs,
+        ' All 50 name slots are compared with the previous scan. When any of them differs,
         ' the whole list is rebuilt from ActionNum(0) entries.
-        For mm = 0 To 19
+        For mm = 0 To 49
             If ActionStr(0, mm) <> ActionStr22(0, mm) Then
                 ListBox1.Items.Clear()
                 For ii = 1 To ActionNum(0)
@@ -76,7 +76,7 @@ Partial Public Class Frm_EVRILIN_Data
                 Exit For
             End If
         Next mm
-        For mm = 0 To 19
+        For mm = 0 To 49
             If ActionStr(1, mm) <> ActionStr22(1, mm) Then
                 ListBox2.Items.Clear()
                 For ii = 1 To ActionNum(1)
@@ -85,7 +85,7 @@ Partial Public Class Frm_EVRILIN_Data
                 Exit For
             End If
         Next mm
-        For mm = 0 To 19
+        For mm = 0 To 49
             If ActionStr(2, mm) <> ActionStr22(2, mm) Then
                 ListBox3.Items.Clear()
                 For ii = 1 To ActionNum(2)
@@ -94,7 +94,7 @@ Partial Public Class Frm_EVRILIN_Data
                 Exit For
             End If
         Next mm
-        For mm = 0 To 19
+        For mm = 0 To 49
             If ActionStr(3, mm) <> ActionStr22(3, mm) Then
                 ListBox4.Items.Clear()
                 For ii = 1 To ActionNum(3)
@@ -107,7 +107,7 @@ Partial Public Class Frm_EVRILIN_Data
                 Exit For
             End If
         Next mm
-        For mm = 0 To 19
+        For mm = 0 To 49
             If ActionStr(4, mm) <> ActionStr22(4, mm) Then
                 ListBox5.Items.Clear()
                 For ii = 1 To ActionNum(4)
