@@ -307,7 +307,7 @@ Partial Class Frm_Input
           If AscW(c) = 128 Or AscW(c) < 247 Then
           Else
             '汉字
-            If InStr(Define.StrWord, c, CompareMethod.Text) = 0 Or InStr(Define.OtherStrWord, c, CompareMethod.Text) Or InStr(Define.LabelStrWord, c, CompareMethod.Text) Then
+            If InStr(Define.StrWord, c, CompareMethod.Text) = 0 And InStr(Define.OtherStrWord, c, CompareMethod.Text) = 0 And InStr(Define.LabelStrWord, c, CompareMethod.Text) = 0 Then
               ' LabelStrWord, LabelStrWordUcode, ByteNum and Wi grow together across calls.
               ' Resetting one without the others leaves them out of step.
               Define.LabelStrWord = Define.LabelStrWord + c
