@@ -479,7 +479,7 @@ Public Class Frm_Module
 
     Private Sub textbox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         If RealTimeData(39) = 0 Or RealTimeData(39) >= 46 And InitValue(0) = "EVRILINS" Or RealTimeData(39) >= 107 And InitValue(0) = "EVRILINA" Then
-            If (e.KeyChar <= Microsoft.VisualBasic.ChrW(33) And e.KeyChar >= Microsoft.VisualBasic.ChrW(126) And e.KeyChar <> vbBack) Or e.KeyChar = Microsoft.VisualBasic.ChrW(37) Or e.KeyChar = Microsoft.VisualBasic.ChrW(39) Then
+            If ((e.KeyChar < Microsoft.VisualBasic.ChrW(33) Or e.KeyChar > Microsoft.VisualBasic.ChrW(126)) And e.KeyChar <> vbBack) Or e.KeyChar = Microsoft.VisualBasic.ChrW(37) Or e.KeyChar = Microsoft.VisualBasic.ChrW(39) Then
                 e.Handled = True
             End If
         Else
@@ -495,7 +495,7 @@ Public Class Frm_Module
     ''' Character codes 37 and 39 never reach TextBox2.
     ''' </summary>
     Private Sub TextBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox2.KeyPress
-        If (e.KeyChar <= Microsoft.VisualBasic.ChrW(33) And e.KeyChar >= Microsoft.VisualBasic.ChrW(126) And e.KeyChar <> vbBack) Or e.KeyChar = Microsoft.VisualBasic.ChrW(37) Or e.KeyChar = Microsoft.VisualBasic.ChrW(39) Then
+        If ((e.KeyChar < Microsoft.VisualBasic.ChrW(33) Or e.KeyChar > Microsoft.VisualBasic.ChrW(126)) And e.KeyChar <> vbBack) Or e.KeyChar = Microsoft.VisualBasic.ChrW(37) Or e.KeyChar = Microsoft.VisualBasic.ChrW(39) Then
             e.Handled = True
         End If
     End Sub
@@ -505,7 +505,7 @@ Public Class Frm_Module
     ''' Character codes 37 and 39 never reach TextBox3.
     ''' </summary>
     Private Sub TextBox3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox3.KeyPress
-        If (e.KeyChar <= Microsoft.VisualBasic.ChrW(33) And e.KeyChar >= Microsoft.VisualBasic.ChrW(126) And e.KeyChar <> vbBack) Or e.KeyChar = Microsoft.VisualBasic.ChrW(37) Or e.KeyChar = Microsoft.VisualBasic.ChrW(39) Then
+        If ((e.KeyChar < Microsoft.VisualBasic.ChrW(33) Or e.KeyChar > Microsoft.VisualBasic.ChrW(126)) And e.KeyChar <> vbBack) Or e.KeyChar = Microsoft.VisualBasic.ChrW(37) Or e.KeyChar = Microsoft.VisualBasic.ChrW(39) Then
             e.Handled = True
         End If
     End Sub
@@ -1333,10 +1333,11 @@ Public Class Frm_Module
             Exit Sub
         End Try
 
-        ' A password flag survives only if its strength icon is showing. The icon shows when the
+        ' A password flag survives only if its strength icon is showing, except the engineer flag
+        ' in the numeric layout, where only digits are allowed. The icon shows when the
         ' TextChanged handler saw at least one digit and one non-digit. A checked role box whose
         ' flag is cleared here produces the failure message below.
-        If PictureBox4.Visible = False Then
+        If PictureBox4.Visible = False And (RealTimeData(39) = 0 Or RealTimeData(39) >= 46 And InitValue(0) = "EVRILINS" Or RealTimeData(39) >= 107 And InitValue(0) = "EVRILINA") Then
             IFWriteEngineerPassword = False
         End If
         If PictureBox5.Visible = False Then
