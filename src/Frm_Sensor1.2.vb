@@ -172,11 +172,11 @@ Partial Public Class Frm_Sensor1
                 stri = Mid(txt.Text, idx1, 1)
                 If AscW(stri) < 0 Or AscW(stri) >= &H80 Then
                     If AscW(stri) = &H80 Or AscW(stri) < &HF7 Then
-                    ElseIf InStr(StrWord, stri, CompareMethod.Text) = 0 Or InStr(OtherStrWord, stri, CompareMethod.Text) Or InStr(LabelStrWord, stri, CompareMethod.Text) Then
+                    ElseIf InStr(StrWord, stri, CompareMethod.Text) = 0 And InStr(OtherStrWord, stri, CompareMethod.Text) = 0 And InStr(LabelStrWord, stri, CompareMethod.Text) = 0 Then
                         LabelStrWord = LabelStrWord & stri
                         ' Adding 65536 and dropping the first hex digit pads the code to four
                         ' digits, e.g. &H41 gives "10041", then "0041".
-                        LabelStrWordUcode = LabelStrWordUcode + Mid(Hex(AscW(LabelStrWord) + 65536), 2, 4)
+                        LabelStrWordUcode = LabelStrWordUcode + Mid(Hex(AscW(stri) + 65536), 2, 4)
 
                         ByteNum = ByteNum + WriteWordAndStr.GetZiku(stri)
                         Wi = Wi + 1
