@@ -122,9 +122,9 @@ Public Class Frm_curveAIN82
             ' Keeps X in non-decreasing order across the eight points. The test uses the raw mouse
             ' X, not the value set above, so a point dragged past a neighbour sits on that
             ' neighbour's X. With neighbours at 20 and 40, dragging to 45 gives 40.
-            If CurrentPoint > 0 And P.ValueLists.Items(0).Value(CurrentPoint - 1) > Format(P.XScreenToValue(e.x), "0") Then
+            If CurrentPoint > 0 AndAlso P.ValueLists.Items(0).Value(CurrentPoint - 1) > Format(P.XScreenToValue(e.x), "0") Then
                 P.ValueLists(0).Value(CurrentPoint) = P.ValueLists.Items(0).Value(CurrentPoint - 1)
-            ElseIf CurrentPoint < 7 And P.ValueLists.Items(0).Value(CurrentPoint + 1) < Format(P.XScreenToValue(e.x), "0") Then
+            ElseIf CurrentPoint < 7 AndAlso P.ValueLists.Items(0).Value(CurrentPoint + 1) < Format(P.XScreenToValue(e.x), "0") Then
                 P.ValueLists(0).Value(CurrentPoint) = P.ValueLists.Items(0).Value(CurrentPoint + 1)
             End If
             AxTChart1.Repaint()
@@ -678,7 +678,7 @@ Public Class Frm_curveAIN82
                 AxTChart1.Series(0).ValueLists(0).Value(h) = AxTChart1.Series(0).ValueLists(0).Value(h)
                 AxTChart1.Series(0).PointValue(h) = AxTChart1.Series(0).PointValue(h) * 1.8 + 32
             Next
-            AxTChart1.Axis.Left.SetMinMax((AxTChart1.Axis.Left.Minimum + 1) * 1.8 + 32 - 5, AxTChart1.Axis.Left.Maximum * 1.8 + 32)
+            AxTChart1.Axis.Left.SetMinMax((AxTChart1.Axis.Left.Minimum + 5) * 1.8 + 32 - 5, AxTChart1.Axis.Left.Maximum * 1.8 + 32)
             AxTChart1.Series(0).ValueFormat = "##0.##"
         ElseIf AxTChart1.Tools(1).asAnnotation.Text = "°F" Then
             AxTChart1.Tools(1).asAnnotation.Text = "°C"
@@ -687,7 +687,7 @@ Public Class Frm_curveAIN82
                 AxTChart1.Series(0).ValueLists(0).Value(r) = AxTChart1.Series(0).ValueLists(0).Value(r)
                 AxTChart1.Series(0).PointValue(r) = (AxTChart1.Series(0).PointValue(r) - 32) / 1.8
             Next
-            AxTChart1.Axis.Left.SetMinMax((AxTChart1.Axis.Left.Minimum + 1 - 32) / 1.8 - 5, (AxTChart1.Axis.Left.Maximum - 32) / 1.8)
+            AxTChart1.Axis.Left.SetMinMax((AxTChart1.Axis.Left.Minimum + 5 - 32) / 1.8 - 5, (AxTChart1.Axis.Left.Maximum - 32) / 1.8)
             AxTChart1.Series(0).ValueFormat = "##0.##"
 
         End If
