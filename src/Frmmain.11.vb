@@ -210,6 +210,7 @@ Partial Public Class FrmMain
             Dim f5 As New InPW
             Dim result As DialogResult
             result = f5.ShowDialog()
+            f5.Dispose()
             rwCode = True                               '之后的操作再次校验密码
         Else
             ComCmd.ReadPassword = True
@@ -263,9 +264,9 @@ Partial Public Class FrmMain
                 End If
             Else
                 If (InitValue(1) = 0) Then
-                    MsgBox("当前版本:" & newResult & vbCrLf & "您的测试软件已经是最新版本!")
+                    MsgBox("当前版本:" & "V" & NewVersion & vbCrLf & "您的测试软件已经是最新版本!")
                 ElseIf InitValue(1) = 1 Then
-                    MsgBox("Current Version:" & newResult & vbCrLf & "Your test software is the latest version!")
+                    MsgBox("Current Version:" & "V" & NewVersion & vbCrLf & "Your test software is the latest version!")
                 End If
 
             End If
@@ -278,7 +279,7 @@ Partial Public Class FrmMain
         Dim UpdateUrl As String = WebUrl
         Dim webUri As Uri = New Uri(UpdateUrl)
         Dim request As HttpWebRequest
-        Dim response As HttpWebResponse
+        Dim response As HttpWebResponse = Nothing
         Dim pattern As String = "soft/shuomingshu/EVRILIN(.*?).rar"""
         Dim pattern1 As String = "soft/shuomingshu/EVRILIN"
         Dim reg As New Regex(pattern, RegexOptions.Multiline)
@@ -288,8 +289,8 @@ Partial Public Class FrmMain
             request = WebRequest.Create(webUri)
 
             request.Method = "GET"
-            response = request.GetResponse
             request.KeepAlive = False
+            response = request.GetResponse
             With New StreamReader(response.GetResponseStream, System.Text.Encoding.GetEncoding("GB2312"))
                 Do While .EndOfStream = False
                     rt = .ReadLine
@@ -304,12 +305,14 @@ Partial Public Class FrmMain
                         rt = ""
                     End If
                 Loop
+                .Close()
             End With
             response.Close()
             NetErr = False
             Return rt
         Catch ex As Exception
             NetErr = True
+            If response IsNot Nothing Then response.Close()
             Return rt
         End Try
 
@@ -349,6 +352,7 @@ Partial Public Class FrmMain
                     Text = "RPU560A"
                     InitValue(0) = Text
                     Me.Text = Text
+                    ControlType = 560
             End Select
             ' The open page stores now, not when the tree is rebuilt over the new defaults.
             fr.Close()
