@@ -1128,8 +1128,8 @@ Partial Module Initial_Value
             Define.GetName(index + 49) = "Adjust Speed Rate)"
             Define.GetName(index + 50) = "Safety Protection Speed(%)"
             Define.GetName(index + 51) = "Safety Protection Delay(s)"
-            Define.GetName(index + 52) = "Normal Run"
-            Define.GetName(index + 53) = "Normal Run"
+            Define.GetName(index + 52) = "Normal Run Output Speed(%)"
+            Define.GetName(index + 53) = "Normal Run Disconnect Speed(%)"
 
             Define.GetName(index + 56) = "Speed Breakage"
             Define.GetName(index + 57) = "Blind Start(s)"
@@ -1171,6 +1171,16 @@ Partial Module Initial_Value
             End If
             Define.GetName(index + 22) = "AIN16_M01-1 Module Enable"
             Define.GetName(index + 23) = "AIN16_M01-2 Module Enable"
+            Define.GetName(index + 24) = "AIN8 Module Enable"
+            Define.GetName(index + 25) = "HMP300 Module Enable"
+            Define.GetName(index + 26) = "TALDAVEX9800RM Enable"
+            Define.GetName(index + 27) = "CAN Module ID"
+            Define.GetName(index + 28) = "Maintenance Enable"
+            Define.GetName(index + 29) = "Maintenance Time"
+            Define.GetName(index + 30) = "Self Check Mode"
+            Define.GetName(index + 31) = "Stop Bits"
+            Define.GetName(index + 32) = "Remote Reset Enable"
+            Define.GetName(index + 33) = "AIN16_M02 Module Enable"
 
             ' 93 + 40 = 133, which matches the Chinese programmable-sensor base.
             index += 40
@@ -1406,8 +1416,8 @@ Partial Module Initial_Value
             ' This is the same re-basing as in the Chinese branch: index becomes 2449, so the hex
             ' offsets are RPU560-relative.
             index = index - &H14
-            Define.GetName(index + &H14) = "RPU560 Input 1 Settings"
-            Define.GetName(index + &H15) = "RPU560 Input 1 valid type"
+            Define.GetName(index + &H14) = "RPU560 Output 1 Settings"
+            Define.GetName(index + &H15) = "RPU560 Output 1 valid type"
             Define.GetName(index + &H16) = "Flywheel Teeth"
             Define.GetName(index + &H17) = "Engine Rated Speed(r/min)"
             Define.GetName(index + &H18) = "Fuel Output Speed(%)"
