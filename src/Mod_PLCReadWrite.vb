@@ -542,6 +542,7 @@ Module Mod_PLCReadWrite
             End While
 
             Tmr_Rxd.Enabled = False
+            If Define.Tmr_Rxd_Flag Then GoTo Write_PLCData_Error
 
             ' Data longer than 52 bytes goes out in 52-byte packets; 600 formula bytes take 11
             ' full packets and a last one of 28. Both the source offset and the target address
@@ -795,6 +796,8 @@ Write_PLCData_Error:
 
                 Exit While
             End While
+
+            If Not ReadSuccess Then GoTo Read_PLCData_Error
 
             ' Only reads are split into chunks; function codes 1, 5 and 6 finish after one
             ' exchange.
