@@ -15,6 +15,7 @@ Partial Public Class Frm_AIN8_2
     ''' Frm_curveAIN82 edits), and the names Config_string_defineAIN82_CN/US(channel).
     ''' </summary>
     Private Config_Addr As Integer
+    Private Value_Loaded As Boolean = False                      '画面值已读取
 
     Private Sub Frm_AIN8_2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Config_Addr = 11017 + Sensor_AIN8_2_Num * 35
@@ -38,7 +39,9 @@ Partial Public Class Frm_AIN8_2
     End Sub
 
     Private Sub Frm_AIN8_2_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        WriteValue()
+        If Value_Loaded Then
+            WriteValue()
+        End If
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
@@ -77,6 +80,7 @@ Partial Public Class Frm_AIN8_2
                 TextBox2.Text = info_Text_E(50)
                 TextBox2.ForeColor = Color.FromArgb(124, 124, 124)
             End If
+            Value_Loaded = True
         Catch ex As Exception
             MsgBox(Text & "   " & Info(info_Text.读取配置数据错误))
             Exit Sub

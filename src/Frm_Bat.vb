@@ -1,4 +1,5 @@
 Public Class Frm_Bat
+    Private Value_Loaded As Boolean = False                      '画面值已读取
 
     Private Sub Frm_Volt_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' ReadWriteFlag 1 reloads from the table and 2 stores to it. The flag is cleared
@@ -13,7 +14,9 @@ Public Class Frm_Bat
 
     Private Sub Frm_Volt_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Values are stored on close, so edits are kept without a separate save.
-        Call WriteValue()
+        If Value_Loaded Then
+            Call WriteValue()
+        End If
     End Sub
 
     Private Sub Frm_Volt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -46,6 +49,7 @@ Public Class Frm_Bat
 
             End If
 
+            Value_Loaded = True
         Catch ex As Exception
             ' This runs when a stored value is outside its slider range or the table cannot be
             ' read. For these two models, a failure on the standby page writes defaults into slots

@@ -1,4 +1,5 @@
 Public Class Frm_Bat_9000A
+    Private Value_Loaded As Boolean = False                      '画面值已读取
 
     Private Sub Frm_Volt_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         '说明：FrmVolt的读配置、写配置
@@ -15,7 +16,9 @@ Public Class Frm_Bat_9000A
     Private Sub Frm_Volt_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Closing the form commits the current control values to the table without a separate
         ' request.
-        WriteValue()
+        If Value_Loaded Then
+            WriteValue()
+        End If
     End Sub
 
     Private Sub Frm_Volt_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -135,6 +138,7 @@ Public Class Frm_Bat_9000A
                 EditConfig_6.CValue = Define.IndataConfig(2486)
               
             End If
+            Value_Loaded = True
         Catch ex As Exception
             ' For these two InitValue(0) names, a read failure on the standby page loads defaults
             ' into the standby block and reads again. The rated value 240 is 24.0 V in tenths, and

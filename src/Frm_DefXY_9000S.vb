@@ -9,6 +9,7 @@ Public Class Frm_DefXY_9000S
     ''' Slot i is stored at IndataConfig(4731 + i), while the grid shows it as address 3500 + i.
     ''' </summary>
     Private Start_Add As Integer = 4731
+    Private Value_Loaded As Boolean = False                      '画面值已读取
 
 
     Private Sub Frm_DefXY_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
@@ -84,6 +85,7 @@ Public Class Frm_DefXY_9000S
                 Def_XY_Indexs(i) = Indexs(IndataConfig(Start_Add + i))
                 DataGridView1.Item(2, i).Value = Def_XY_Str(Def_XY_Indexs(i))
             Next
+            Value_Loaded = True
         Catch ex As Exception
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
         End Try
@@ -161,7 +163,9 @@ Public Class Frm_DefXY_9000S
     End Sub
 
     Private Sub Frm_DefXY_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        WriteValue()
+        If Value_Loaded Then
+            WriteValue()
+        End If
     End Sub
 
     Private Sub DataGridView1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles DataGridView1.Scroll

@@ -1,5 +1,6 @@
 Partial Public Class Frm_Engine
     Inherits System.Windows.Forms.Form
+    Private Value_Loaded As Boolean = False                      '画面值已读取
 
     ''' <summary>
     ''' ReadWriteFlag 1 reads and 2 writes; it is cleared afterwards, so each request runs once.
@@ -18,7 +19,9 @@ Partial Public Class Frm_Engine
         If CheckBox10.Checked = False And CheckBox9.Checked = False Then
             CheckBox9.Checked = True
         End If
-        WriteValue()
+        If Value_Loaded Then
+            WriteValue()
+        End If
     End Sub
 
     ''' <summary>
@@ -221,6 +224,7 @@ Partial Public Class Frm_Engine
                     Next
                 End If
             End If
+            Value_Loaded = True
         Catch ex As Exception
             MsgBox(Me.Text & "   " & Info(info_Text.读取配置数据错误))
         End Try

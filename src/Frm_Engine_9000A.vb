@@ -1,5 +1,6 @@
 Partial Public Class Frm_Engine_9000A
     Inherits System.Windows.Forms.Form
+    Private Value_Loaded As Boolean = False                      '画面值已读取
 
     Friend WithEvents Label60 As System.Windows.Forms.Label
     Friend WithEvents Panel16 As System.Windows.Forms.Panel
@@ -37,7 +38,9 @@ Partial Public Class Frm_Engine_9000A
     If CheckBox10.Checked = False And CheckBox9.Checked = False Then
       CheckBox9.Checked = True
     End If
-    WriteValue()
+    If Value_Loaded Then
+      WriteValue()
+    End If
   End Sub
   Private Sub InitForm()
 
@@ -416,6 +419,7 @@ Partial Public Class Frm_Engine_9000A
         CheckBox40.Checked = IndataConfig(92)
       End If
 
+      Value_Loaded = True
     Catch ex As Exception
       MsgBox(Me.Text & "   " & Info(info_Text.读取配置数据错误))
     End Try

@@ -1,5 +1,6 @@
 Partial Public Class Frm_Engine_9000S
     Inherits System.Windows.Forms.Form
+    Private Value_Loaded As Boolean = False                      '画面值已读取
 
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents Label24 As System.Windows.Forms.Label
@@ -120,7 +121,9 @@ Partial Public Class Frm_Engine_9000S
 
         ' This save runs after the check above, so the stored configuration always holds at least
         ' one crank-success condition.
-        WriteValue()
+        If Value_Loaded Then
+            WriteValue()
+        End If
     End Sub
 
     ''' <summary>
@@ -604,6 +607,7 @@ Partial Public Class Frm_Engine_9000S
             CheckBox8.Checked = (abyte >> 2) Mod 2 <> 0
 
 
+            Value_Loaded = True
         Catch ex As Exception
             ' The form caption is put in front of the message so the user can tell which settings
             ' screen failed to load.

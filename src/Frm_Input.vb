@@ -7,6 +7,7 @@ Partial Class Frm_Input
     ''' at Add_Start + 16.
     ''' </summary>
     Dim Add_Start As UInteger
+    Dim Value_Loaded As Boolean = False                          '画面值已读取
 
     Public WithEvents ComboBox27 As System.Windows.Forms.ComboBox
     Public WithEvents ComboBox28 As System.Windows.Forms.ComboBox
@@ -114,7 +115,9 @@ Partial Class Frm_Input
     End Sub
 
     Private Sub Frm_Input_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        WriteValue()
+        If Value_Loaded Then
+            WriteValue()
+        End If
     End Sub
 
     Private Sub ReadValue()
@@ -227,6 +230,7 @@ Partial Class Frm_Input
                 CheckBox4.Checked = IndataConfig(Add_Start + 24 + 5)
                 CheckBox5.Checked = IndataConfig(Add_Start + 30 + 5)
             End If
+            Value_Loaded = True
         Catch ex As Exception
             ' Boxes and sliders set before the failure keep their loaded values.
             MsgBox(Me.Text + "   " + Info(ParaSet.info_Text.读取配置数据错误))

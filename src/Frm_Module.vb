@@ -12,6 +12,7 @@ Public Class Frm_Module
     Dim isOpen As Boolean = False 'pictruebox的图片显示
     Dim isOpen1 As Boolean = False
     Dim isOpen2 As Boolean = False
+    Private Value_Loaded As Boolean = False                      '画面值已读取
 
     Private Sub Frm_Module_EnabledChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.EnabledChanged
         ' EnabledChanged fires on both enabling and disabling. ReadWriteFlag selects a reload (1)
@@ -36,7 +37,9 @@ Public Class Frm_Module
     ''' <remarks></remarks>
     Private Sub Frm_Module_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The form also saves when it is closed, not only when ReadWriteFlag asks for it.
-        WriteValue()
+        If Value_Loaded Then
+            WriteValue()
+        End If
     End Sub
 
     Private Sub Frm_Module_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -449,6 +452,7 @@ Public Class Frm_Module
 
             End If
 
+            Value_Loaded = True
         Catch ex As Exception
             ' A single failure stops the whole load. The message names this form through its Text.
             MsgBox(Text & "   " & Common.Info(ParaSet.info_Text.读取配置数据错误))

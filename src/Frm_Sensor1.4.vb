@@ -1,5 +1,6 @@
 Partial Public Class Frm_Sensor1
     Inherits System.Windows.Forms.Form
+    Private Value_Loaded As Boolean = False                      '画面值已读取
 
     ''' <summary>
     ''' Finds this page's block of IndataConfig from Sensor_Frm_Num, then fills the lists and loads
@@ -75,7 +76,9 @@ Partial Public Class Frm_Sensor1
     End Sub
 
     Private Sub Frm_Sensor1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        WriteValue()
+        If Value_Loaded Then
+            WriteValue()
+        End If
     End Sub
 
     ''' <summary>

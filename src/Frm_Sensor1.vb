@@ -431,6 +431,7 @@ Partial Public Class Frm_Sensor1
                 TextBox2.Text = info_Text_E(50)
                 TextBox2.ForeColor = Color.FromArgb(124, 124, 124)
             End If
+            Value_Loaded = True
         Catch ex As Exception
             ' After a failure, the panels below keep whatever enabled state they already had.
             MsgBox(Text & "   " & Info(info_Text.读取配置数据错误))

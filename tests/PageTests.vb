@@ -225,6 +225,8 @@ Public Class PageTests
                 Open(main, page.Item2)
                 Assert.That(WaitFor(Function() seen.Count > 0, 3), page.Item1)
                 Assert.That(seen(0), [Does].EndWith(Info(ParaSet.info_Text.读取配置数据错误)))
+                main.fr.Close()                                                ' leaving the half-read page keeps the stored word
+                Assert.That(IndataConfig(40), [Is].EqualTo(999), page.Item1)
             Finally
                 answering.Stop()
                 main.Dispose()
