@@ -11,7 +11,7 @@ Partial Public Class FrmMain
     Private Sub OpenFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripButton.Click, OpenToolStripMenuItem.Click
         Dim FileNumber As Integer
         Dim configIndex As UShort
-        Dim FileName As String
+        Dim FileLine As String
         Dim headerCount As UShort
         Dim temp_val As UShort
         Dim openFileDlg As OpenFileDialog = New OpenFileDialog()
@@ -33,7 +33,7 @@ Partial Public Class FrmMain
 
         configIndex = 0
         headerCount = 0
-        FileName = ""
+        FileLine = ""
         argcnt = 0
         temp_val = 0
 
@@ -58,20 +58,20 @@ Partial Public Class FrmMain
                 ' for the data.
                 Using FileReader As New System.IO.StreamReader(FilePath, System.Text.Encoding.UTF8)
                     Do While (Not FileReader.EndOfStream)
-                        FileName = FileReader.ReadLine()
+                        FileLine = FileReader.ReadLine()
                         ' Cuts two characters after "=", the sign and the one after it. A line
                         ' without "=" gives IndexOf -1, so only its first character is dropped.
-                        FileName = FileName.Substring(FileName.IndexOf("=") + 2)
-                        If Mid(FileName, 1, 3) = "Ver" Then
-                            FileVer = Val(Mid(FileName, 4, 1) & Mid(FileName, 6, 1) & Mid(FileName, 8, 1) & Mid(FileName, 10, 1))
-                        ElseIf Mid(FileName, 1, 1) = "v" Then
+                        FileLine = FileLine.Substring(FileLine.IndexOf("=") + 2)
+                        If Mid(FileLine, 1, 3) = "Ver" Then
+                            FileVer = Val(Mid(FileLine, 4, 1) & Mid(FileLine, 6, 1) & Mid(FileLine, 8, 1) & Mid(FileLine, 10, 1))
+                        ElseIf Mid(FileLine, 1, 1) = "v" Then
                             ' ModuleVer takes the two characters after "v".
-                            ModuleVer = Mid(FileName, 2, 2)
+                            ModuleVer = Mid(FileLine, 2, 2)
                         Else
                             ' The first line that starts with neither "Ver" nor "v" is taken as
                             ' the model name and ends the header scan. If no such line exists,
                             ' temp_str stays "" and the file is rejected below as the wrong type.
-                            temp_str = FileName.Trim
+                            temp_str = FileLine.Trim
                             Exit Do
                         End If
                     Loop
@@ -131,37 +131,37 @@ Partial Public Class FrmMain
                         FileNumber = FreeFile()
                         Using FileReader As New System.IO.StreamReader(FilePath, System.Text.Encoding.UTF8)
                             Do While (Not FileReader.EndOfStream)
-                                FileName = FileReader.ReadLine()
+                                FileLine = FileReader.ReadLine()
                                 ' Unlike the header scan, this keeps everything after "=" alone. A
                                 ' line with no "=" is kept whole (IndexOf -1 + 1 = 0), and that is
                                 ' how the bare "[PLC]" line is matched.
-                                FileName = FileName.Substring(FileName.IndexOf("=") + 1)
+                                FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
                                 ' From "[PLC]" on, the file is read by position, not by key, in
                                 ' this fixed order: timers, counters, functions, one logic count
                                 ' line, then count × 16 logic values. The lengths of the PLC
                                 ' arrays set how many lines each block takes, so they must match
                                 ' the layout that wrote the file. Exit Do ignores anything after
                                 ' the table.
-                                If FileName = "[PLC]" Then
+                                If FileLine = "[PLC]" Then
                                     For arg = 0 To PLC_Timer_Data.Length - 1
-                                        FileName = FileReader.ReadLine
+                                        FileLine = FileReader.ReadLine
                                         ' A line without "=" still takes up its slot, so the
                                         ' reading stays aligned. That index keeps whatever value
                                         ' it held before.
-                                        If FileName.IndexOf("=") = -1 Then Continue For
-                                        FileName = FileName.Substring(FileName.IndexOf("=") + 1)
-                                        PLC_Timer_Data(arg) = Val(FileName)
+                                        If FileLine.IndexOf("=") = -1 Then Continue For
+                                        FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
+                                        PLC_Timer_Data(arg) = Val(FileLine)
                                     Next
                                     For arg = 0 To PLC_Counter_Data.Length - 1
-                                        FileName = FileReader.ReadLine
-                                        If FileName.IndexOf("=") = -1 Then Continue For
-                                        FileName = FileName.Substring(FileName.IndexOf("=") + 1)
-                                        PLC_Counter_Data(arg) = Val(FileName)
+                                        FileLine = FileReader.ReadLine
+                                        If FileLine.IndexOf("=") = -1 Then Continue For
+                                        FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
+                                        PLC_Counter_Data(arg) = Val(FileLine)
                                     Next
                                     For arg = 0 To PLC_Function_Data.Length - 1
-                                        FileName = FileReader.ReadLine
-                                        If FileName.IndexOf("=") = -1 Then Continue For
-                                        FileName = FileName.Substring(FileName.IndexOf("=") + 1)
+                                        FileLine = FileReader.ReadLine
+                                        If FileLine.IndexOf("=") = -1 Then Continue For
+                                        FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
                                         ' Within the function block, every 30th entry from 10 to
                                         ' 580 holds text instead of a number. It goes to
                                         ' Config_string_define(279 + (arg - 10) / 30); for example
@@ -169,69 +169,69 @@ Partial Public Class FrmMain
                                         ' PLC_Function_Data slots are not written.
                                         Select Case arg
                                             Case 10
-                                                Config_string_define(279) = FileName
+                                                Config_string_define(279) = FileLine
                                             Case 40
-                                                Config_string_define(280) = FileName
+                                                Config_string_define(280) = FileLine
                                             Case 70
-                                                Config_string_define(281) = FileName
+                                                Config_string_define(281) = FileLine
                                             Case 100
-                                                Config_string_define(282) = FileName
+                                                Config_string_define(282) = FileLine
                                             Case 130
-                                                Config_string_define(283) = FileName
+                                                Config_string_define(283) = FileLine
                                             Case 160
-                                                Config_string_define(284) = FileName
+                                                Config_string_define(284) = FileLine
                                             Case 190
-                                                Config_string_define(285) = FileName
+                                                Config_string_define(285) = FileLine
                                             Case 220
-                                                Config_string_define(286) = FileName
+                                                Config_string_define(286) = FileLine
                                             Case 250
-                                                Config_string_define(287) = FileName
+                                                Config_string_define(287) = FileLine
                                             Case 280
-                                                Config_string_define(288) = FileName
+                                                Config_string_define(288) = FileLine
                                             Case 310
-                                                Config_string_define(289) = FileName
+                                                Config_string_define(289) = FileLine
                                             Case 340
-                                                Config_string_define(290) = FileName
+                                                Config_string_define(290) = FileLine
                                             Case 370
-                                                Config_string_define(291) = FileName
+                                                Config_string_define(291) = FileLine
                                             Case 400
-                                                Config_string_define(292) = FileName
+                                                Config_string_define(292) = FileLine
                                             Case 430
-                                                Config_string_define(293) = FileName
+                                                Config_string_define(293) = FileLine
                                             Case 460
-                                                Config_string_define(294) = FileName
+                                                Config_string_define(294) = FileLine
                                             Case 490
-                                                Config_string_define(295) = FileName
+                                                Config_string_define(295) = FileLine
                                             Case 520
-                                                Config_string_define(296) = FileName
+                                                Config_string_define(296) = FileLine
                                             Case 550
-                                                Config_string_define(297) = FileName
+                                                Config_string_define(297) = FileLine
                                             Case 580
-                                                Config_string_define(298) = FileName
+                                                Config_string_define(298) = FileLine
                                             Case Else
-                                                PLC_Function_Data(arg) = Val(FileName)
+                                                PLC_Function_Data(arg) = Val(FileLine)
                                         End Select
                                     Next
                                     ' This line has no "=" check. At end of file ReadLine returns
                                     ' Nothing and Substring throws, which lands in the outer Catch
                                     ' with the error message.
-                                    FileName = FileReader.ReadLine()
-                                    FileName = FileName.Substring(FileName.IndexOf("=") + 1)
-                                    PLC_Count = Val(FileName)
+                                    FileLine = FileReader.ReadLine()
+                                    FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
+                                    PLC_Count = Val(FileLine)
                                     If PLC_Count > 0 Then
                                         ' There are 16 values per logic row, so PLC_Count = 3
                                         ' reads 48 lines into rows 0 to 2. A count of 0 or less
                                         ' skips the table.
                                         ReDim alarm_round_file(PLC_Count * 16 - 1)
                                         For arg = 0 To PLC_Count * 16 - 1
-                                            FileName = FileReader.ReadLine
-                                            If FileName.IndexOf("=") = -1 Then Continue For
-                                            FileName = FileName.Substring(FileName.IndexOf("=") + 1)
+                                            FileLine = FileReader.ReadLine
+                                            If FileLine.IndexOf("=") = -1 Then Continue For
+                                            FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
                                             ' Val returns a Double that is narrowed to Byte here.
                                             ' A value over 255 or below 0 raises
                                             ' OverflowException, which goes to the outer Catch,
                                             ' and a fraction is rounded.
-                                            alarm_round_file(arg) = Val(FileName)
+                                            alarm_round_file(arg) = Val(FileLine)
                                         Next
                                         For arg = 0 To PLC_Count - 1
                                             For arg_bit = 0 To 15
@@ -249,7 +249,7 @@ Partial Public Class FrmMain
                                     If headerCount > argcnt Then
                                         ' The line is passed with the current index. The returned
                                         ' index plus one is where the next line goes.
-                                        configIndex = Open_EVRILIN(configIndex, FileName)
+                                        configIndex = Open_EVRILIN(configIndex, FileLine)
                                         configIndex += 1
                                     Else
                                         headerCount += 1
@@ -277,82 +277,82 @@ Partial Public Class FrmMain
                         FileNumber = FreeFile()
                         Using FileReader As New System.IO.StreamReader(FilePath, System.Text.Encoding.UTF8)
                             Do While (Not FileReader.EndOfStream)
-                                FileName = FileReader.ReadLine()
-                                FileName = FileName.Substring(FileName.IndexOf("=") + 1)
+                                FileLine = FileReader.ReadLine()
+                                FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
                                 ' Same positional "[PLC]" layout as the EVRILIN branch; only the
                                 ' per-line handler differs.
-                                If FileName = "[PLC]" Then
+                                If FileLine = "[PLC]" Then
                                     For k = 0 To PLC_Timer_Data.Length - 1
-                                        FileName = FileReader.ReadLine
-                                        If FileName.IndexOf("=") = -1 Then Continue For
-                                        FileName = FileName.Substring(FileName.IndexOf("=") + 1)
-                                        PLC_Timer_Data(k) = Val(FileName)
+                                        FileLine = FileReader.ReadLine
+                                        If FileLine.IndexOf("=") = -1 Then Continue For
+                                        FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
+                                        PLC_Timer_Data(k) = Val(FileLine)
                                     Next
                                     For k = 0 To PLC_Counter_Data.Length - 1
-                                        FileName = FileReader.ReadLine
-                                        If FileName.IndexOf("=") = -1 Then Continue For
-                                        FileName = FileName.Substring(FileName.IndexOf("=") + 1)
-                                        PLC_Counter_Data(k) = Val(FileName)
+                                        FileLine = FileReader.ReadLine
+                                        If FileLine.IndexOf("=") = -1 Then Continue For
+                                        FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
+                                        PLC_Counter_Data(k) = Val(FileLine)
                                     Next
                                     For k = 0 To PLC_Function_Data.Length - 1
-                                        FileName = FileReader.ReadLine
-                                        If FileName.IndexOf("=") = -1 Then Continue For
-                                        FileName = FileName.Substring(FileName.IndexOf("=") + 1)
+                                        FileLine = FileReader.ReadLine
+                                        If FileLine.IndexOf("=") = -1 Then Continue For
+                                        FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
                                         Select Case k
                                             Case 10
-                                                Config_string_define(279) = FileName
+                                                Config_string_define(279) = FileLine
                                             Case 40
-                                                Config_string_define(280) = FileName
+                                                Config_string_define(280) = FileLine
                                             Case 70
-                                                Config_string_define(281) = FileName
+                                                Config_string_define(281) = FileLine
                                             Case 100
-                                                Config_string_define(282) = FileName
+                                                Config_string_define(282) = FileLine
                                             Case 130
-                                                Config_string_define(283) = FileName
+                                                Config_string_define(283) = FileLine
                                             Case 160
-                                                Config_string_define(284) = FileName
+                                                Config_string_define(284) = FileLine
                                             Case 190
-                                                Config_string_define(285) = FileName
+                                                Config_string_define(285) = FileLine
                                             Case 220
-                                                Config_string_define(286) = FileName
+                                                Config_string_define(286) = FileLine
                                             Case 250
-                                                Config_string_define(287) = FileName
+                                                Config_string_define(287) = FileLine
                                             Case 280
-                                                Config_string_define(288) = FileName
+                                                Config_string_define(288) = FileLine
                                             Case 310
-                                                Config_string_define(289) = FileName
+                                                Config_string_define(289) = FileLine
                                             Case 340
-                                                Config_string_define(290) = FileName
+                                                Config_string_define(290) = FileLine
                                             Case 370
-                                                Config_string_define(291) = FileName
+                                                Config_string_define(291) = FileLine
                                             Case 400
-                                                Config_string_define(292) = FileName
+                                                Config_string_define(292) = FileLine
                                             Case 430
-                                                Config_string_define(293) = FileName
+                                                Config_string_define(293) = FileLine
                                             Case 460
-                                                Config_string_define(294) = FileName
+                                                Config_string_define(294) = FileLine
                                             Case 490
-                                                Config_string_define(295) = FileName
+                                                Config_string_define(295) = FileLine
                                             Case 520
-                                                Config_string_define(296) = FileName
+                                                Config_string_define(296) = FileLine
                                             Case 550
-                                                Config_string_define(297) = FileName
+                                                Config_string_define(297) = FileLine
                                             Case 580
-                                                Config_string_define(298) = FileName
+                                                Config_string_define(298) = FileLine
                                             Case Else
-                                                PLC_Function_Data(k) = Val(FileName)
+                                                PLC_Function_Data(k) = Val(FileLine)
                                         End Select
                                     Next
-                                    FileName = FileReader.ReadLine()
-                                    FileName = FileName.Substring(FileName.IndexOf("=") + 1)
-                                    PLC_Count = Val(FileName)
+                                    FileLine = FileReader.ReadLine()
+                                    FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
+                                    PLC_Count = Val(FileLine)
                                     If PLC_Count > 0 Then
                                         ReDim alarm_round_file(PLC_Count * 16 - 1)
                                         For k = 0 To PLC_Count * 16 - 1
-                                            FileName = FileReader.ReadLine
-                                            If FileName.IndexOf("=") = -1 Then Continue For
-                                            FileName = FileName.Substring(FileName.IndexOf("=") + 1)
-                                            alarm_round_file(k) = Val(FileName)
+                                            FileLine = FileReader.ReadLine
+                                            If FileLine.IndexOf("=") = -1 Then Continue For
+                                            FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
+                                            alarm_round_file(k) = Val(FileLine)
                                         Next
                                         For k = 0 To PLC_Count - 1
                                             For k1 = 0 To 15
@@ -363,7 +363,7 @@ Partial Public Class FrmMain
                                     Exit Do
                                 Else
                                     If headerCount > argcnt Then
-                                        configIndex = Open_EVRILINE(configIndex, FileName)
+                                        configIndex = Open_EVRILINE(configIndex, FileLine)
                                         configIndex += 1
                                     Else
                                         headerCount += 1
@@ -390,82 +390,82 @@ Partial Public Class FrmMain
                         FileNumber = FreeFile()
                         Using FileReader As New System.IO.StreamReader(FilePath, System.Text.Encoding.UTF8)
                             Do While (Not FileReader.EndOfStream)
-                                FileName = FileReader.ReadLine()
-                                FileName = FileName.Substring(FileName.IndexOf("=") + 1)
+                                FileLine = FileReader.ReadLine()
+                                FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
                                 ' Same "[PLC]" layout as EVRILIN. The EVRILINA layout also has 20
                                 ' string lines after the logic table.
-                                If FileName = "[PLC]" Then
+                                If FileLine = "[PLC]" Then
                                     For numb = 0 To PLC_Timer_Data.Length - 1
-                                        FileName = FileReader.ReadLine
-                                        If FileName.IndexOf("=") = -1 Then Continue For
-                                        FileName = FileName.Substring(FileName.IndexOf("=") + 1)
-                                        PLC_Timer_Data(numb) = Val(FileName)
+                                        FileLine = FileReader.ReadLine
+                                        If FileLine.IndexOf("=") = -1 Then Continue For
+                                        FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
+                                        PLC_Timer_Data(numb) = Val(FileLine)
                                     Next
                                     For numb = 0 To PLC_Counter_Data.Length - 1
-                                        FileName = FileReader.ReadLine
-                                        If FileName.IndexOf("=") = -1 Then Continue For
-                                        FileName = FileName.Substring(FileName.IndexOf("=") + 1)
-                                        PLC_Counter_Data(numb) = Val(FileName)
+                                        FileLine = FileReader.ReadLine
+                                        If FileLine.IndexOf("=") = -1 Then Continue For
+                                        FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
+                                        PLC_Counter_Data(numb) = Val(FileLine)
                                     Next
                                     For numb = 0 To PLC_Function_Data.Length - 1
-                                        FileName = FileReader.ReadLine
-                                        If FileName.IndexOf("=") = -1 Then Continue For
-                                        FileName = FileName.Substring(FileName.IndexOf("=") + 1)
+                                        FileLine = FileReader.ReadLine
+                                        If FileLine.IndexOf("=") = -1 Then Continue For
+                                        FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
                                         Select Case numb
                                             Case 10
-                                                Config_string_define(279) = FileName
+                                                Config_string_define(279) = FileLine
                                             Case 40
-                                                Config_string_define(280) = FileName
+                                                Config_string_define(280) = FileLine
                                             Case 70
-                                                Config_string_define(281) = FileName
+                                                Config_string_define(281) = FileLine
                                             Case 100
-                                                Config_string_define(282) = FileName
+                                                Config_string_define(282) = FileLine
                                             Case 130
-                                                Config_string_define(283) = FileName
+                                                Config_string_define(283) = FileLine
                                             Case 160
-                                                Config_string_define(284) = FileName
+                                                Config_string_define(284) = FileLine
                                             Case 190
-                                                Config_string_define(285) = FileName
+                                                Config_string_define(285) = FileLine
                                             Case 220
-                                                Config_string_define(286) = FileName
+                                                Config_string_define(286) = FileLine
                                             Case 250
-                                                Config_string_define(287) = FileName
+                                                Config_string_define(287) = FileLine
                                             Case 280
-                                                Config_string_define(288) = FileName
+                                                Config_string_define(288) = FileLine
                                             Case 310
-                                                Config_string_define(289) = FileName
+                                                Config_string_define(289) = FileLine
                                             Case 340
-                                                Config_string_define(290) = FileName
+                                                Config_string_define(290) = FileLine
                                             Case 370
-                                                Config_string_define(291) = FileName
+                                                Config_string_define(291) = FileLine
                                             Case 400
-                                                Config_string_define(292) = FileName
+                                                Config_string_define(292) = FileLine
                                             Case 430
-                                                Config_string_define(293) = FileName
+                                                Config_string_define(293) = FileLine
                                             Case 460
-                                                Config_string_define(294) = FileName
+                                                Config_string_define(294) = FileLine
                                             Case 490
-                                                Config_string_define(295) = FileName
+                                                Config_string_define(295) = FileLine
                                             Case 520
-                                                Config_string_define(296) = FileName
+                                                Config_string_define(296) = FileLine
                                             Case 550
-                                                Config_string_define(297) = FileName
+                                                Config_string_define(297) = FileLine
                                             Case 580
-                                                Config_string_define(298) = FileName
+                                                Config_string_define(298) = FileLine
                                             Case Else
-                                                PLC_Function_Data(numb) = Val(FileName)
+                                                PLC_Function_Data(numb) = Val(FileLine)
                                         End Select
                                     Next
-                                    FileName = FileReader.ReadLine()
-                                    FileName = FileName.Substring(FileName.IndexOf("=") + 1)
-                                    PLC_Count = Val(FileName)
+                                    FileLine = FileReader.ReadLine()
+                                    FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
+                                    PLC_Count = Val(FileLine)
                                     If PLC_Count > 0 Then
                                         ReDim alarm_round_file(PLC_Count * 16 - 1)
                                         For numb = 0 To PLC_Count * 16 - 1
-                                            FileName = FileReader.ReadLine
-                                            If FileName.IndexOf("=") = -1 Then Continue For
-                                            FileName = FileName.Substring(FileName.IndexOf("=") + 1)
-                                            alarm_round_file(numb) = Val(FileName)
+                                            FileLine = FileReader.ReadLine
+                                            If FileLine.IndexOf("=") = -1 Then Continue For
+                                            FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
+                                            alarm_round_file(numb) = Val(FileLine)
                                         Next
                                         For numb = 0 To PLC_Count - 1
                                             For numb_bit = 0 To 15
@@ -483,16 +483,16 @@ Partial Public Class FrmMain
                                     ' order 299 to 318.
                                     If FileVer >= 1413 Then
                                         For numb = 1 To 20
-                                            FileName = FileReader.ReadLine
-                                            If FileName.IndexOf("=") = -1 Then Continue For
-                                            FileName = FileName.Substring(FileName.IndexOf("=") + 1)
-                                            Config_string_define(298 + numb) = FileName
+                                            FileLine = FileReader.ReadLine
+                                            If FileLine.IndexOf("=") = -1 Then Continue For
+                                            FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
+                                            Config_string_define(298 + numb) = FileLine
                                         Next
                                     End If
                                     Exit Do
                                 Else
                                     If headerCount > argcnt Then
-                                        configIndex = Open_EVRILINA(configIndex, FileName)
+                                        configIndex = Open_EVRILINA(configIndex, FileLine)
                                         configIndex += 1
                                     Else
                                         headerCount += 1
@@ -533,82 +533,82 @@ Partial Public Class FrmMain
                         FileNumber = FreeFile()
                         Using FileReader As New System.IO.StreamReader(FilePath, System.Text.Encoding.UTF8)
                             Do While (Not FileReader.EndOfStream)
-                                FileName = FileReader.ReadLine()
-                                FileName = FileName.Substring(FileName.IndexOf("=") + 1)
+                                FileLine = FileReader.ReadLine()
+                                FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
                                 ' Same positional "[PLC]" layout as EVRILIN, without the extra
                                 ' strings of EVRILINA.
-                                If FileName = "[PLC]" Then
+                                If FileLine = "[PLC]" Then
                                     For k_elements = 0 To PLC_Timer_Data.Length - 1
-                                        FileName = FileReader.ReadLine
-                                        If FileName.IndexOf("=") = -1 Then Continue For
-                                        FileName = FileName.Substring(FileName.IndexOf("=") + 1)
-                                        PLC_Timer_Data(k_elements) = Val(FileName)
+                                        FileLine = FileReader.ReadLine
+                                        If FileLine.IndexOf("=") = -1 Then Continue For
+                                        FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
+                                        PLC_Timer_Data(k_elements) = Val(FileLine)
                                     Next
                                     For k_elements = 0 To PLC_Counter_Data.Length - 1
-                                        FileName = FileReader.ReadLine
-                                        If FileName.IndexOf("=") = -1 Then Continue For
-                                        FileName = FileName.Substring(FileName.IndexOf("=") + 1)
-                                        PLC_Counter_Data(k_elements) = Val(FileName)
+                                        FileLine = FileReader.ReadLine
+                                        If FileLine.IndexOf("=") = -1 Then Continue For
+                                        FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
+                                        PLC_Counter_Data(k_elements) = Val(FileLine)
                                     Next
                                     For k_elements = 0 To PLC_Function_Data.Length - 1
-                                        FileName = FileReader.ReadLine
-                                        If FileName.IndexOf("=") = -1 Then Continue For
-                                        FileName = FileName.Substring(FileName.IndexOf("=") + 1)
+                                        FileLine = FileReader.ReadLine
+                                        If FileLine.IndexOf("=") = -1 Then Continue For
+                                        FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
                                         Select Case k_elements
                                             Case 10
-                                                Config_string_define(279) = FileName
+                                                Config_string_define(279) = FileLine
                                             Case 40
-                                                Config_string_define(280) = FileName
+                                                Config_string_define(280) = FileLine
                                             Case 70
-                                                Config_string_define(281) = FileName
+                                                Config_string_define(281) = FileLine
                                             Case 100
-                                                Config_string_define(282) = FileName
+                                                Config_string_define(282) = FileLine
                                             Case 130
-                                                Config_string_define(283) = FileName
+                                                Config_string_define(283) = FileLine
                                             Case 160
-                                                Config_string_define(284) = FileName
+                                                Config_string_define(284) = FileLine
                                             Case 190
-                                                Config_string_define(285) = FileName
+                                                Config_string_define(285) = FileLine
                                             Case 220
-                                                Config_string_define(286) = FileName
+                                                Config_string_define(286) = FileLine
                                             Case 250
-                                                Config_string_define(287) = FileName
+                                                Config_string_define(287) = FileLine
                                             Case 280
-                                                Config_string_define(288) = FileName
+                                                Config_string_define(288) = FileLine
                                             Case 310
-                                                Config_string_define(289) = FileName
+                                                Config_string_define(289) = FileLine
                                             Case 340
-                                                Config_string_define(290) = FileName
+                                                Config_string_define(290) = FileLine
                                             Case 370
-                                                Config_string_define(291) = FileName
+                                                Config_string_define(291) = FileLine
                                             Case 400
-                                                Config_string_define(292) = FileName
+                                                Config_string_define(292) = FileLine
                                             Case 430
-                                                Config_string_define(293) = FileName
+                                                Config_string_define(293) = FileLine
                                             Case 460
-                                                Config_string_define(294) = FileName
+                                                Config_string_define(294) = FileLine
                                             Case 490
-                                                Config_string_define(295) = FileName
+                                                Config_string_define(295) = FileLine
                                             Case 520
-                                                Config_string_define(296) = FileName
+                                                Config_string_define(296) = FileLine
                                             Case 550
-                                                Config_string_define(297) = FileName
+                                                Config_string_define(297) = FileLine
                                             Case 580
-                                                Config_string_define(298) = FileName
+                                                Config_string_define(298) = FileLine
                                             Case Else
-                                                PLC_Function_Data(k_elements) = Val(FileName)
+                                                PLC_Function_Data(k_elements) = Val(FileLine)
                                         End Select
                                     Next
-                                    FileName = FileReader.ReadLine()
-                                    FileName = FileName.Substring(FileName.IndexOf("=") + 1)
-                                    PLC_Count = Val(FileName)
+                                    FileLine = FileReader.ReadLine()
+                                    FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
+                                    PLC_Count = Val(FileLine)
                                     If PLC_Count > 0 Then
                                         ReDim alarm_round_file(PLC_Count * 16 - 1)
                                         For k_elements = 0 To PLC_Count * 16 - 1
-                                            FileName = FileReader.ReadLine
-                                            If FileName.IndexOf("=") = -1 Then Continue For
-                                            FileName = FileName.Substring(FileName.IndexOf("=") + 1)
-                                            alarm_round_file(k_elements) = Val(FileName)
+                                            FileLine = FileReader.ReadLine
+                                            If FileLine.IndexOf("=") = -1 Then Continue For
+                                            FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
+                                            alarm_round_file(k_elements) = Val(FileLine)
                                         Next
                                         For k_elements = 0 To PLC_Count - 1
                                             For k_bit = 0 To 15
@@ -619,7 +619,7 @@ Partial Public Class FrmMain
                                     Exit Do
                                 Else
                                     If headerCount > argcnt Then
-                                        configIndex = Open_EVRILINS(configIndex, FileName)
+                                        configIndex = Open_EVRILINS(configIndex, FileLine)
                                         configIndex += 1
                                     Else
                                         headerCount += 1
@@ -659,10 +659,10 @@ Partial Public Class FrmMain
                         ' header goes to Open_RPU560 until end of file.
                         Using FileReader As New System.IO.StreamReader(FilePath, System.Text.Encoding.UTF8)
                             Do While (Not FileReader.EndOfStream)
-                                FileName = FileReader.ReadLine()
-                                FileName = FileName.Substring(FileName.IndexOf("=") + 1)
+                                FileLine = FileReader.ReadLine()
+                                FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
                                 If headerCount > argcnt Then
-                                    configIndex = Open_RPU560(configIndex, FileName)
+                                    configIndex = Open_RPU560(configIndex, FileLine)
                                     configIndex += 1
                                 Else
                                     headerCount += 1
@@ -688,10 +688,10 @@ Partial Public Class FrmMain
                         ' the file is read to its end.
                         Using FileReader As New System.IO.StreamReader(FilePath, System.Text.Encoding.UTF8)
                             Do While (Not FileReader.EndOfStream)
-                                FileName = FileReader.ReadLine()
-                                FileName = FileName.Substring(FileName.IndexOf("=") + 1)
+                                FileLine = FileReader.ReadLine()
+                                FileLine = FileLine.Substring(FileLine.IndexOf("=") + 1)
                                 If headerCount > argcnt Then
-                                    configIndex = Open_RPU560B(configIndex, FileName)
+                                    configIndex = Open_RPU560B(configIndex, FileLine)
                                     configIndex += 1
                                 Else
                                     headerCount += 1
