@@ -1028,7 +1028,7 @@ EndSub:
     End Function
 
     Public Function ReadWriteZiKu(ByVal Addr As Byte, ByVal FunNum As Byte, ByVal StartAddr As UInt64,
-                                  ByVal DataLeng As Integer, Optional ByVal ByteNum As String = "0") As Boolean
+                                  ByVal DataLeng As Integer, Optional ByVal HexData As String = "0") As Boolean
         '第一步 只能读取 执行正常通讯，获取中文享套及字库时
         '第二部 读取字库时
 
@@ -1120,10 +1120,10 @@ EndSub:
                 SendData(6) = RWAddr / 2 'UInt16
 
                 If RWAddr = 0 Then
-                    SendData(7) = CByte("&h" + ByteNum.Substring(2 * MDAddr, 2))
+                    SendData(7) = CByte("&h" + HexData.Substring(2 * MDAddr, 2))
                 ElseIf RWAddr / 2 >= 1 Then
                     For i = 0 To (RWAddr / 2) - 1
-                        SendData(7 + i) = CByte("&h" + ByteNum.Substring(2 * i + MDAddr, 2))
+                        SendData(7 + i) = CByte("&h" + HexData.Substring(2 * i + MDAddr, 2))
                     Next
 
                 End If
