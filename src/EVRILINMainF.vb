@@ -1232,9 +1232,7 @@ Module EVRILINMainF
 
                     End If
                 End If
-                ' The divisor 10936 differs from the loop end 11016. At i = 11016 the value is
-                ' still 30 + 771120 \ 10936 = 100.
-                FrmMain.ToolStripProgressBar1.Value = 30 + i * 70 \ 10936
+                FrmMain.ToolStripProgressBar1.Value = 30 + i * 70 \ 11016
             Next i
             If i > 11016 Then FrmMain.ToolStripProgressBar1.Value = 100
 
