@@ -14,6 +14,15 @@ Public Class Frm_Module
     Dim isOpen2 As Boolean = False
     Private Value_Loaded As Boolean = False                      '画面值已读取
 
+    ''' <summary>
+    ''' True when all three role passwords use the packed-text layout: RealTimeData(39) is 0, at
+    ''' least 46 on EVRILINS or at least 107 on EVRILINA (And binds tighter than Or). Otherwise
+    ''' only TextBox1 is kept, as a number in IndataConfig(95).
+    ''' </summary>
+    Private Function PackedLayout() As Boolean
+        Return RealTimeData(39) = 0 Or RealTimeData(39) >= 46 And InitValue(0) = "EVRILINS" Or RealTimeData(39) >= 107 And InitValue(0) = "EVRILINA"
+    End Function
+
     Private Sub Frm_Module_EnabledChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.EnabledChanged
         ' EnabledChanged fires on both enabling and disabling. ReadWriteFlag selects a reload (1)
         ' or a save (2). It is reset to 0 so the next change of Enabled does nothing unless the
@@ -378,13 +387,9 @@ Public Class Frm_Module
             CheckBox29.Checked = IFWriteTechnicianPassword
             CheckBox30.Checked = IFWriteOperatorPassword
 
-            ' And binds tighter than Or. This test is true for RealTimeData(39) of 0, for at least
-            ' 46 on EVRILINS, or for at least 107 on EVRILINA. In that case all three passwords
-            ' use the packed-text layout; otherwise only TextBox1 is kept, as a number in
-            ' IndataConfig(95). The same test appears in WriteValue and in both TextBox1 key
-            ' handlers. All four copies must match, or a password is read in one layout and
-            ' written in the other.
-            If RealTimeData(39) = 0 Or RealTimeData(39) >= 46 And InitValue(0) = "EVRILINS" Or RealTimeData(39) >= 107 And InitValue(0) = "EVRILINA" Then
+            ' WriteValue and both TextBox1 key handlers ask PackedLayout too, so a password is
+            ' read and written in the same layout.
+            If PackedLayout() Then
                 '解密 ascll码
                 TextBox1.Text = ChrW(IndataConfig(5410) Mod 256) & ChrW(IndataConfig(5409) >> 8) & ChrW(IndataConfig(5409) Mod 256) & ChrW(IndataConfig(5408) >> 8) & ChrW(IndataConfig(5408) Mod 256)
                 TextBox2.Text = ChrW(IndataConfig(5415) Mod 256) & ChrW(IndataConfig(5414) >> 8) & ChrW(IndataConfig(5414) Mod 256) & ChrW(IndataConfig(5413) >> 8) & ChrW(IndataConfig(5413) Mod 256)
@@ -461,7 +466,7 @@ Public Class Frm_Module
 
     Private Sub TextBox1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyUp
         Dim TextBoxText As String
-        If RealTimeData(39) = 0 Or RealTimeData(39) >= 46 And InitValue(0) = "EVRILINS" Or RealTimeData(39) >= 107 And InitValue(0) = "EVRILINA" Then
+        If PackedLayout() Then
             Exit Sub
         End If
         TextBoxText = ""
@@ -482,7 +487,7 @@ Public Class Frm_Module
     End Sub
 
     Private Sub textbox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
-        If RealTimeData(39) = 0 Or RealTimeData(39) >= 46 And InitValue(0) = "EVRILINS" Or RealTimeData(39) >= 107 And InitValue(0) = "EVRILINA" Then
+        If PackedLayout() Then
             If ((e.KeyChar < Microsoft.VisualBasic.ChrW(33) Or e.KeyChar > Microsoft.VisualBasic.ChrW(126)) And e.KeyChar <> vbBack) Or e.KeyChar = Microsoft.VisualBasic.ChrW(37) Or e.KeyChar = Microsoft.VisualBasic.ChrW(39) Then
                 e.Handled = True
             End If
@@ -1111,7 +1116,7 @@ Public Class Frm_Module
 
             ' Same layout test as in ReadValue. TextBox2 and TextBox3 are stored only in the
             ' packed layout.
-            If RealTimeData(39) = 0 Or RealTimeData(39) >= 46 And InitValue(0) = "EVRILINS" Or RealTimeData(39) >= 107 And InitValue(0) = "EVRILINA" Then
+            If PackedLayout() Then
 
                 ' Each password is left-padded with zeros to six characters and packed two
                 ' characters per word, high byte first, into 5410, 5409 and 5408. Example: "12345"
@@ -1341,7 +1346,7 @@ Public Class Frm_Module
         ' in the numeric layout, where only digits are allowed. The icon shows when the
         ' TextChanged handler saw at least one digit and one non-digit. A checked role box whose
         ' flag is cleared here produces the failure message below.
-        If PictureBox4.Visible = False And (RealTimeData(39) = 0 Or RealTimeData(39) >= 46 And InitValue(0) = "EVRILINS" Or RealTimeData(39) >= 107 And InitValue(0) = "EVRILINA") Then
+        If PictureBox4.Visible = False And PackedLayout() Then
             IFWriteEngineerPassword = False
         End If
         If PictureBox5.Visible = False Then
