@@ -1234,7 +1234,6 @@ Module EVRILINMainF
                 End If
                 FrmMain.ToolStripProgressBar1.Value = 30 + i * 70 \ 11016
             Next i
-            If i > 11016 Then FrmMain.ToolStripProgressBar1.Value = 100
 
         ElseIf InitValue(0) = "RPU560A" Or InitValue(0) = "RPU560" Then
 
