@@ -194,9 +194,9 @@ Public Class Frm_curve
                 ' A dragged point may not pass the X of its left or right neighbour; equal X
                 ' values are allowed. This keeps the same ordering that the X box handler
                 ' enforces.
-                If (CurrentPoint > 0 And .ValueLists.Items(0).Value(CurrentPoint - 1) > Format(.XScreenToValue(e.x), "0")) Then
+                If (CurrentPoint > 0 AndAlso .ValueLists.Items(0).Value(CurrentPoint - 1) > Format(.XScreenToValue(e.x), "0")) Then
                     .ValueLists.Items(0).Value(CurrentPoint) = .ValueLists.Items(0).Value(CurrentPoint - 1)
-                ElseIf (CurrentPoint < 7 And .ValueLists.Items(0).Value(CurrentPoint + 1) < Format(.XScreenToValue(e.x), "0")) Then
+                ElseIf (CurrentPoint < 7 AndAlso .ValueLists.Items(0).Value(CurrentPoint + 1) < Format(.XScreenToValue(e.x), "0")) Then
                     .ValueLists.Items(0).Value(CurrentPoint) = .ValueLists.Items(0).Value(CurrentPoint + 1)
                 End If
 
