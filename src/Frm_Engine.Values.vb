@@ -15,9 +15,11 @@ Partial Public Class Frm_Engine
     End Sub
 
     Private Sub Frm_Engine_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        ' At least one start-success condition is stored: speed when neither is ticked.
+        ' At least one start-success condition is stored: speed when neither is ticked, or oil
+        ' pressure where speed cannot be one (CheckBox9_CheckedChanged).
         If CheckBox10.Checked = False And CheckBox9.Checked = False Then
             CheckBox9.Checked = True
+            If CheckBox9.Checked = False Then CheckBox10.Checked = True
         End If
         If Value_Loaded Then
             WriteValue()

@@ -34,9 +34,10 @@ Partial Public Class Frm_Engine_9000A
 
   Private Sub Frm_Engine_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
     ' At least one start-success condition must be set before writing. Speed is chosen when
-    ' neither is checked.
+    ' neither is checked, or oil pressure where speed cannot be one (CheckBox9_CheckedChanged).
     If CheckBox10.Checked = False And CheckBox9.Checked = False Then
       CheckBox9.Checked = True
+      If CheckBox9.Checked = False Then CheckBox10.Checked = True
     End If
     If Value_Loaded Then
       WriteValue()

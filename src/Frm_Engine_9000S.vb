@@ -115,8 +115,10 @@ Partial Public Class Frm_Engine_9000S
     Private Sub Frm_Engine_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' At least one crank-success condition must be selected. If neither oil pressure nor speed
         ' is ticked, speed is forced on before the values are saved.
+        ' Where speed cannot be one (CheckBox9_CheckedChanged), oil pressure is ticked instead.
         If (CheckBox10.Checked = False And CheckBox9.Checked = False) Then
             CheckBox9.Checked = True
+            If CheckBox9.Checked = False Then CheckBox10.Checked = True
         End If
 
         ' This save runs after the check above, so the stored configuration always holds at least
