@@ -1685,6 +1685,92 @@ Partial Module Initial_Value
             Define.GetName(index + &H1E) = "AIN16_M01-2 speed3 upper limit warn setval(r/min)"
             Define.GetName(index + &H1F) = "AIN16_M01-2 speed3 upper limit warn delay(s)"
 
+            ' The same slots as the Chinese 560B, AIN16_M02, current output and AIN8 names.
+            index = &H9C3
+            name = "560B sensor "
+            For i = 1 To 2
+                Define.GetName(index + 0) = name & i & " type"
+                Define.GetName(index + 1) = name & i & " curve type"
+                Define.GetName(index + 2) = name & i & " warn speed(%)"
+                Define.GetName(index + 3) = name & i & " range"
+                Define.GetName(index + 4) = name & i & " open circuit act"
+                Define.GetName(index + 5) = name & i & " upper limit shutdown enable"
+                Define.GetName(index + 6) = name & i & " upper limit shutdown setval(%)"
+                Define.GetName(index + 7) = name & i & " upper limit shutdown delay(s)"
+                Define.GetName(index + 8) = name & i & " lower limit shutdown enable"
+                Define.GetName(index + 9) = name & i & " lower limit shutdown setval(%)"
+                Define.GetName(index + 10) = name & i & " lower limit shutdown delay(s)"
+                Define.GetName(index + 11) = name & i & " upper limit warn enable"
+                Define.GetName(index + 12) = name & i & " upper limit warn setval(%)"
+                Define.GetName(index + 13) = name & i & " upper limit warn return(%)"
+                Define.GetName(index + 14) = name & i & " upper limit warn delay(s)"
+                Define.GetName(index + 15) = name & i & " lower limit warn enable"
+                Define.GetName(index + 16) = name & i & " lower limit warn setval(%)"
+                Define.GetName(index + 17) = name & i & " lower limit warn return(%)"
+                Define.GetName(index + 18) = name & i & " lower limit warn delay(s)"
+                Define.GetName(index + 19) = name & i & " X1 resistance"
+                Define.GetName(index + 20) = name & i & " X2 resistance"
+                Define.GetName(index + 21) = name & i & " X3 resistance"
+                Define.GetName(index + 22) = name & i & " X4 resistance"
+                Define.GetName(index + 23) = name & i & " X5 resistance"
+                Define.GetName(index + 24) = name & i & " X6 resistance"
+                Define.GetName(index + 25) = name & i & " X7 resistance"
+                Define.GetName(index + 26) = name & i & " X8 resistance"
+                Define.GetName(index + 27) = name & i & " Y1 value"
+                Define.GetName(index + 28) = name & i & " Y2 value"
+                Define.GetName(index + 29) = name & i & " Y3 value"
+                Define.GetName(index + 30) = name & i & " Y4 value"
+                Define.GetName(index + 31) = name & i & " Y5 value"
+                Define.GetName(index + 32) = name & i & " Y6 value"
+                Define.GetName(index + 33) = name & i & " Y7 value"
+                Define.GetName(index + 34) = name & i & " Y8 value"
+                index += 35
+            Next
+            For i = 0 To 11
+                Define.GetName(&H1079 + i * &H13) = "AIN16_M02 sensor " & i + 1 & " Settings"
+            Next
+            For i = 1 To 3
+                Define.GetName(4443 + i * 2) = "4_20mA Output Set" & i
+                Define.GetName(4444 + i * 2) = "4_20mA Output Range" & i
+            Next
+            For i = 0 To 7
+                Define.GetName(4451 + i * 35) = "AIN8 sensor " & i + 1 & " type"
+                Define.GetName(4452 + i * 35) = "AIN8 sensor " & i + 1 & " curve type"
+                Define.GetName(4453 + i * 35) = "AIN8 sensor " & i + 1 & " warn speed"
+                Define.GetName(4454 + i * 35) = "AIN8 sensor " & i + 1 & " range"
+                Define.GetName(4455 + i * 35) = "AIN8 sensor " & i + 1 & " open circuit act"
+                Define.GetName(4456 + i * 35) = "AIN8 sensor " & i + 1 & " upper limit shutdown enable"
+                Define.GetName(4457 + i * 35) = "AIN8 sensor " & i + 1 & " upper limit shutdown setval"
+                Define.GetName(4458 + i * 35) = "AIN8 sensor " & i + 1 & " upper limit shutdown delay"
+                Define.GetName(4459 + i * 35) = "AIN8 sensor " & i + 1 & " lower limit shutdown enable"
+                Define.GetName(4460 + i * 35) = "AIN8 sensor " & i + 1 & " lower limit shutdown setval"
+                Define.GetName(4461 + i * 35) = "AIN8 sensor " & i + 1 & " lower limit shutdown delay"
+                Define.GetName(4462 + i * 35) = "AIN8 sensor " & i + 1 & " upper limit warn enable"
+                Define.GetName(4463 + i * 35) = "AIN8 sensor " & i + 1 & " upper limit warn setval"
+                Define.GetName(4464 + i * 35) = "AIN8 sensor " & i + 1 & " upper limit warn return"
+                Define.GetName(4465 + i * 35) = "AIN8 sensor " & i + 1 & " upper limit warn delay"
+                Define.GetName(4466 + i * 35) = "AIN8 sensor " & i + 1 & " lower limit warn enable"
+                Define.GetName(4467 + i * 35) = "AIN8 sensor " & i + 1 & " lower limit warn setval"
+                Define.GetName(4468 + i * 35) = "AIN8 sensor " & i + 1 & " lower limit warn return"
+                Define.GetName(4469 + i * 35) = "AIN8 sensor " & i + 1 & " lower limit warn delay"
+                Define.GetName(4470 + i * 35) = "AIN8 sensor " & i + 1 & " X1 resistance"
+                Define.GetName(4471 + i * 35) = "AIN8 sensor " & i + 1 & " X2 resistance"
+                Define.GetName(4472 + i * 35) = "AIN8 sensor " & i + 1 & " X3 resistance"
+                Define.GetName(4473 + i * 35) = "AIN8 sensor " & i + 1 & " X4 resistance"
+                Define.GetName(4474 + i * 35) = "AIN8 sensor " & i + 1 & " X5 resistance"
+                Define.GetName(4475 + i * 35) = "AIN8 sensor " & i + 1 & " X6 resistance"
+                Define.GetName(4476 + i * 35) = "AIN8 sensor " & i + 1 & " X7 resistance"
+                Define.GetName(4477 + i * 35) = "AIN8 sensor " & i + 1 & " X8 resistance"
+                Define.GetName(4478 + i * 35) = "AIN8 sensor " & i + 1 & " Y1 value"
+                Define.GetName(4479 + i * 35) = "AIN8 sensor " & i + 1 & " Y2 value"
+                Define.GetName(4480 + i * 35) = "AIN8 sensor " & i + 1 & " Y3 value"
+                Define.GetName(4481 + i * 35) = "AIN8 sensor " & i + 1 & " Y4 value"
+                Define.GetName(4482 + i * 35) = "AIN8 sensor " & i + 1 & " Y5 value"
+                Define.GetName(4483 + i * 35) = "AIN8 sensor " & i + 1 & " Y6 value"
+                Define.GetName(4484 + i * 35) = "AIN8 sensor " & i + 1 & " Y7 value"
+                Define.GetName(4485 + i * 35) = "AIN8 sensor " & i + 1 & " Y8 value"
+            Next
+
             ' Same fixed label base (5437) and offsets as the Chinese label block.
             index = 5437
             '开关量名称
