@@ -1212,8 +1212,7 @@ nextaddr2:
             ' PageNum is reset to 0 for every run. The Catch below closes streamToPrint only when
             ' PageNum is non-zero.
             PageNum = 0
-            ' EVRILINS gets the EVRILIN title here, even though its lines were written by the last
-            ' register branch above.
+            ' EVRILINS gets the EVRILIN title, as it gets the EVRILINA register layout above.
             If (InitValue(0) = "EVRILIN" Or InitValue(0) = "EVRILINE" Or InitValue(0) = "EVRILINA" Or InitValue(0) = "EVRILINS") Then
                 If (InitValue(1) = 0) Then
                     pd.DocumentName = "EVRILIN模块配置清单"
