@@ -170,6 +170,7 @@ Public Class FileTests
             Assert.That(DocumentName, [Is].EqualTo("EVRILIN Configuration"))
             Assert.That(listing(0), [Is].EqualTo("Controller Type=EVRILINA"))
             Assert.That(listing, Has.Member(GetName(5715) & "=Last label"))
+            Assert.That(listing, Has.Some.StartsWith("AIN8 sensor 1 type="))
             Assert.That(Pages.Length, [Is].GreaterThan(1))
         Finally
             answering.Stop()

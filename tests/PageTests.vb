@@ -86,6 +86,15 @@ Public Class PageTests
             Dim editor = Application.OpenForms.OfType(Of Frm_curve).Single()
             Assert.That(main.Enabled, [Is].False)
             Assert.That(editor.AxTChart1.Series(0).PointValue(3), [Is].EqualTo(300))
+            Dim chart = editor.AxTChart1                                       ' drag the first point a little to the right
+            Dim at = (From x In Enumerable.Range(0, chart.Width) From y In Enumerable.Range(0, chart.Height)
+                      Where chart.Series(0).Clicked(x, y) = 0 Select New Drawing.Point(x, y)).First()
+            Dim mouse = Sub(name As String, p As Drawing.Point) GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).
+                                                            Invoke(chart, {New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0)})
+            mouse("OnMouseDown", at)
+            mouse("OnMouseMove", New Drawing.Point(at.X + 20, at.Y))
+            mouse("OnMouseUp", New Drawing.Point(at.X + 20, at.Y))
+            Assert.That(editor.NumericUpDown1.Value, [Is].GreaterThan(0).And.LessThan(10))
             editor.NumericUpDown20.Value = 321                                 ' point 4's Y box
             Assert.That(editor.AxTChart1.Series(0).PointValue(3), [Is].EqualTo(321))
             editor.Button3.PerformClick()                                      ' unit: °C to °F
@@ -263,6 +272,12 @@ Public Class PageTests
             Open(main, &H101000)
             Dim page = DirectCast(main.fr, Frm_Engine_9000S)
             Assert.That({page.CheckBox6.Checked, page.CheckBox7.Checked, page.CheckBox8.Checked}, [Is].EqualTo({False, False, True}))
+            page.ComboBox1.SelectedIndex = 0                ' first engine type, no flywheel teeth: speed can't end the crank
+            page.CheckBox10.Checked = False
+            page.CheckBox1.Checked = False
+            page.CheckBox9.Checked = False
+            Open(main, &H101100)
+            Assert.That(IndataConfig(24), [Is].EqualTo(1))  ' oil pressure is stored as the condition
         Finally
             main.Dispose()
         End Try
